@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents QueryBackupSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CommandToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SendACommandToGroup1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SendACommandToGroup0ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AppendSettingsToFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AmplitudeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetOutput3AmplitudeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetOutput2AmplitudeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetOutput1AmplitudeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetOutput0AmplitudeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetGroup0ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Amplitude2 As System.Windows.Forms.Label
+    Friend WithEvents Amplitude3 As System.Windows.Forms.Label
+    Friend WithEvents Amplitude0 As System.Windows.Forms.Label
+    Friend WithEvents Amplitude1 As System.Windows.Forms.Label
+    Friend WithEvents Amp2 As System.Windows.Forms.TextBox
+    Friend WithEvents Amp3 As System.Windows.Forms.TextBox
+    Friend WithEvents Amp0 As System.Windows.Forms.TextBox
+    Friend WithEvents Amp1 As System.Windows.Forms.TextBox
+    Friend WithEvents Amp2Hex As System.Windows.Forms.TextBox
+    Friend WithEvents Phase2Hex As System.Windows.Forms.TextBox
+    Friend WithEvents Amp3Hex As System.Windows.Forms.TextBox
+    Friend WithEvents Phase3Hex As System.Windows.Forms.TextBox
+    Friend WithEvents Amp0Hex As System.Windows.Forms.TextBox
+    Friend WithEvents Phase0Hex As System.Windows.Forms.TextBox
+    Friend WithEvents Amp1Hex As System.Windows.Forms.TextBox
+    Friend WithEvents Phase1Hex As System.Windows.Forms.TextBox
+    Friend WithEvents Freq3Hex As System.Windows.Forms.TextBox
+    Friend WithEvents Freq2Hex As System.Windows.Forms.TextBox
+    Friend WithEvents Freq1Hex As System.Windows.Forms.TextBox
+    Friend WithEvents Freq0Hex As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ClockLabel As System.Windows.Forms.Label
+    Friend WithEvents Kp As System.Windows.Forms.TextBox
+    Friend WithEvents ClockSource As System.Windows.Forms.TextBox
+    Friend WithEvents KpLabel As System.Windows.Forms.Label
+    Friend WithEvents ExternalClockFrequency As System.Windows.Forms.TextBox
+    Friend WithEvents ExternalClockFrequencyLabel As System.Windows.Forms.Label
+    Friend WithEvents ClockToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnterExternalClockFrequencyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Set409AToExternalClockOperationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Set409AToInternalClockOperationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetClockMultiplierForExternalClockToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveExternalClockFrequencyToConfigFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearExternalClockFrequencyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadFromFileToRAMTableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
