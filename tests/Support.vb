@@ -78,7 +78,7 @@ Public Class Dialogs
                 Dim Message As Reflection.FieldInfo = Dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Dim Text As String = Dialog.Text & ": " & String.Join(" ", Texts(Dialog, GetType(Label))) & If(Message Is Nothing, "", CStr(Message.GetValue(Dialog)))
                 Seen.Add(Text)
-                Dim Entry As Control = Find(Dialog, Function(C) (TypeOf C Is TextBox Or TypeOf C Is ComboBox) AndAlso C.Visible AndAlso C.Enabled)
+                Dim Entry As Control = Find(Dialog, Function(C) (TypeOf C Is TextBox OrElse (TypeOf C Is ComboBox AndAlso CType(C, ComboBox).DropDownStyle <> ComboBoxStyle.DropDownList)) AndAlso C.Visible AndAlso C.Enabled)
                 Dim Wanted As String() = {Answer}
                 If Entry IsNot Nothing And Answer <> "Cancel" Then
                     Entry.Text = Answer
