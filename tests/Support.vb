@@ -21,6 +21,8 @@ Public Class Instrument
         For Each Port As String In Ports
             Dim Info As New ProcessStartInfo("socat", "PTY,link=" & Port & ",raw,echo=0 ""EXEC:mono " & StandIn & " " & Part & """")
             Info.UseShellExecute = False
+            Info.RedirectStandardOutput = True
+            Info.RedirectStandardError = True
             Info.WorkingDirectory = Folder
             Joins.Add(Process.Start(Info))
             Dim Watch As Stopwatch = Stopwatch.StartNew()

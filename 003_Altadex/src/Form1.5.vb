@@ -612,7 +612,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub EnableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnableToolStripMenuItem.Click
+    Private Sub EnableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnableToolStripMenuItem.Click, TurnOnToolStripMenuItem.Click
         Dim CmdString As String = "A E" & vbCrLf
         CommandBox.Text = CmdString
         Dim ComPort As String = ("COM" + ComGp1.Text)
@@ -620,7 +620,7 @@ Partial Public Class Form1
         ClearDisplayBottom()
 
     End Sub
-    Private Sub DisableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisableToolStripMenuItem.Click
+    Private Sub DisableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisableToolStripMenuItem.Click, TurnOffToolStripMenuItem.Click
         Dim CmdString As String = "A D" & vbCrLf
         CommandBox.Text = CmdString
         Dim ComPort As String = ("COM" + ComGp1.Text)
