@@ -1006,4 +1006,100 @@ Partial Public Class Form1
     End Function
 
 
+    Private Sub ViewAvailableCOMPortsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewAvailableCOMPortsToolStripMenuItem.Click
+        Dim PortNames As String = ""
+        For Each PortName As String In My.Computer.Ports.SerialPortNames
+            PortNames = PortNames + "  " + PortName
+        Next
+        MsgBox(PortNames, MsgBoxStyle.OkOnly, "COM Ports on This Computer")
+    End Sub
+
+    Private Sub DisplayCurrentSettingsToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisplayCurrentSettingsToolStripMenuItem.Click
+        QueryProcessor("QUE")
+    End Sub
+
+    Private Sub ClearExternalClockFrequencyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearExternalClockFrequencyToolStripMenuItem.Click
+        ExternalClockFrequencyVariable = "0"
+        ExternalClockFrequency.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' Kept in the settings, which are written when the program closes.
+    ''' </summary>
+    Private Sub SaveExternalClockFrequencyToConfigFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveExternalClockFrequencyToConfigFileToolStripMenuItem.Click
+        My.Settings.ExternalClockFreqConfig = ExternalClockFrequencyVariable
+    End Sub
+
+    ''' <summary>
+    ''' Sends "Kp" and the multiplier as two hex digits, so 15 goes out as "Kp 0F". The multiplier
+    ''' field that ComputeClockMultiplier reads holds 1 to 31.
+    ''' </summary>
+    Private Sub SetClockMultiplierForExternalClockToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetClockMultiplierForExternalClockToolStripMenuItem.Click
+        Dim MultiplierStr As String = InputBox("Enter the Clock Multiplier, an integer from 1 to 31.  It is normally 15 with the internal clock.", "Clock Multiplier")
+        Dim Multiplier As Integer
+        Try
+            Multiplier = CInt(MultiplierStr)
+            If Multiplier > 31 Then
+                MsgBox("Clock Multiplier too Large")
+                Exit Sub
+            End If
+            If Multiplier < 1 Then
+                MsgBox("Clock Multiplier too Small")
+                Exit Sub
+            End If
+        Catch ex As InvalidCastException
+            If MultiplierStr <> "" Then
+                MsgBox("Bad Entry. Only integers between 1 and 31 can be entered. ")
+            End If
+            Exit Sub
+        End Try
+        Dim SendCmd As String = "Kp " + PadHexTo2(Hex(Multiplier)) + vbCrLf
+        Dim PortName As String = "COM" + ComGp1.Text
+        'Display the Command
+        CommandBox.Text = SendCmd
+        ResponseBox.Text = SendToPort(SendCmd, PortName, 99)
+    End Sub
+
+    ''' <summary>
+    ''' Sends the file's pairs of 29-character lines, a table 0 line then a table 1 line, as RAM
+    ''' table rows at addresses 0000, 0001 and on.
+    ''' </summary>
+    Private Sub LoadFromFileToRAMTableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadFromFileToRAMTableToolStripMenuItem.Click
+        'Skip is True while a table 0 line is expected
+        Dim Skip As Boolean = True
+        Dim TableAddress As Integer = 0
+        Dim StreamReadLineString As String
+
+        If LoadSettings.ShowDialog <> 1 Then
+            Exit Sub
+        End If
+        StopRamLoad = 0
+        Try
+            Using streamReader As New IO.StreamReader(LoadSettings.FileName)
+                ResponseBox.Text = ""
+                Do
+                    StreamReadLineString = streamReader.ReadLine()
+                    If StreamReadLineString = Nothing Then Exit Do
+                    If StopRamLoad = 2 Then Exit Do
+                    If StreamReadLineString.Length <> 29 Then
+                        MsgBox("Error, A line in the file had the wrong number of characters.", , "Load Settings From File")
+                        Exit Sub
+                    End If
+                    If TableScriptLineProcessor(StreamReadLineString, PadHexTo4(Hex(TableAddress)), Skip) = False Then
+                        MsgBox(" Error in loading file for RAM Table, Exiting File", , "409 Script File")
+                        Exit Sub
+                    End If
+                    'After the table 1 line the next address starts
+                    If Skip = False Then TableAddress = TableAddress + 1
+                    Skip = Not Skip
+                Loop
+                streamReader.Close()
+            End Using
+        Catch ex As Exception
+            MsgBox("Error in Load File to Ram Code")
+            Exit Sub
+        End Try
+        MsgBox("Completed Loading Settings from File", , "Load Settings From File")
+    End Sub
+
 End Class
