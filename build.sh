@@ -4,7 +4,7 @@
 set -eu
 cd "$(dirname "$0")"
 root=$(pwd)
-parts="002 003 004"
+parts="001 002 003 004"
 gcc -shared -fPIC -o stubs/serialpty.so stubs/serialpty.c -ldl
 dotnet build -nologo -v q -c Release stubs/Instrument/Instrument.vbproj
 for part in $parts; do

@@ -172,6 +172,7 @@ namespace Altadex
       this.CheckBox2.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.0f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
       this.CheckBox2.Location = new System.Drawing.Point(26, 224);
       this.CheckBox2.Name = "CheckBox2";
+      this.CheckBox2.CheckedChanged += new System.EventHandler(this.CheckBox2_CheckedChanged);
       this.CheckBox2.Size = new System.Drawing.Size(170, 19);
       this.CheckBox2.TabIndex = 13;
       this.CheckBox2.Text = "Save Settings Enabled";
@@ -300,6 +301,7 @@ namespace Altadex
       this.CheckBox3.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.0f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
       this.CheckBox3.Location = new System.Drawing.Point(28, 224);
       this.CheckBox3.Name = "CheckBox3";
+      this.CheckBox3.CheckedChanged += new System.EventHandler(this.CheckBox3_CheckedChanged);
       this.CheckBox3.Size = new System.Drawing.Size(170, 19);
       this.CheckBox3.TabIndex = 11;
       this.CheckBox3.Text = "Save Settings Enabled";
@@ -452,6 +454,7 @@ namespace Altadex
       this.CheckBox0.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.0f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
       this.CheckBox0.Location = new System.Drawing.Point(30, 224);
       this.CheckBox0.Name = "CheckBox0";
+      this.CheckBox0.CheckedChanged += new System.EventHandler(this.CheckBox0_CheckedChanged);
       this.CheckBox0.Size = new System.Drawing.Size(170, 19);
       this.CheckBox0.TabIndex = 15;
       this.CheckBox0.Text = "Save Settings Enabled";
@@ -579,6 +582,7 @@ namespace Altadex
       this.CheckBox1.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.0f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
       this.CheckBox1.Location = new System.Drawing.Point(28, 224);
       this.CheckBox1.Name = "CheckBox1";
+      this.CheckBox1.CheckedChanged += new System.EventHandler(this.CheckBox1_CheckedChanged);
       this.CheckBox1.Size = new System.Drawing.Size(170, 19);
       this.CheckBox1.TabIndex = 14;
       this.CheckBox1.Text = "Save Settings Enabled";
@@ -698,6 +702,7 @@ namespace Altadex
       // LoadFromFileToolStripMenuItem
       // 
       this.LoadFromFileToolStripMenuItem.Name = "LoadFromFileToolStripMenuItem";
+      this.LoadFromFileToolStripMenuItem.Click += new System.EventHandler(this.LoadFromFileToolStripMenuItem_Click);
       this.LoadFromFileToolStripMenuItem.Size = new System.Drawing.Size(219, 22);
       this.LoadFromFileToolStripMenuItem.Text = "Run Commands From File";
       this.LoadFromFileToolStripMenuItem.Visible = false;
@@ -712,6 +717,7 @@ namespace Altadex
       // SaveToFileToolStripMenuItem
       // 
       this.SaveToFileToolStripMenuItem.Name = "SaveToFileToolStripMenuItem";
+      this.SaveToFileToolStripMenuItem.Click += new System.EventHandler(this.SaveToFileToolStripMenuItem_Click);
       this.SaveToFileToolStripMenuItem.Size = new System.Drawing.Size(219, 22);
       this.SaveToFileToolStripMenuItem.Text = "Save Settings to File";
       this.SaveToFileToolStripMenuItem.Visible = false;
@@ -719,6 +725,7 @@ namespace Altadex
       // AppendSettingsToFileToolStripMenuItem
       // 
       this.AppendSettingsToFileToolStripMenuItem.Name = "AppendSettingsToFileToolStripMenuItem";
+      this.AppendSettingsToFileToolStripMenuItem.Click += new System.EventHandler(this.AppendSettingsToFileToolStripMenuItem_Click);
       this.AppendSettingsToFileToolStripMenuItem.Size = new System.Drawing.Size(219, 22);
       this.AppendSettingsToFileToolStripMenuItem.Text = "Append Settings to File";
       this.AppendSettingsToFileToolStripMenuItem.Visible = false;
@@ -726,6 +733,7 @@ namespace Altadex
       // ExitToolStripMenuItem
       // 
       this.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem";
+      this.ExitToolStripMenuItem.Click += new System.EventHandler(this.ExitToolStripMenuItem_Click);
       this.ExitToolStripMenuItem.Size = new System.Drawing.Size(219, 22);
       this.ExitToolStripMenuItem.Text = "Exit";
       // 
@@ -739,6 +747,7 @@ namespace Altadex
       // Set3FrequencyToolStripMenuItem
       // 
       this.Set3FrequencyToolStripMenuItem.Name = "Set3FrequencyToolStripMenuItem";
+      this.Set3FrequencyToolStripMenuItem.Click += new System.EventHandler(this.SetFrequency3ToolStripMenuItem_Click);
       this.Set3FrequencyToolStripMenuItem.Size = new System.Drawing.Size(243, 22);
       this.Set3FrequencyToolStripMenuItem.Text = "Set Output 3 Frequency";
       this.Set3FrequencyToolStripMenuItem.Visible = false;
@@ -746,6 +755,7 @@ namespace Altadex
       // Set2FrequencyToolStripMenuItem
       // 
       this.Set2FrequencyToolStripMenuItem.Name = "Set2FrequencyToolStripMenuItem";
+      this.Set2FrequencyToolStripMenuItem.Click += new System.EventHandler(this.SetFrequency2ToolStripMenuItem_Click);
       this.Set2FrequencyToolStripMenuItem.Size = new System.Drawing.Size(243, 22);
       this.Set2FrequencyToolStripMenuItem.Text = "Set Output 2 Frequency";
       this.Set2FrequencyToolStripMenuItem.Visible = false;
@@ -753,12 +763,14 @@ namespace Altadex
       // SetCosineFrequencyToolStripMenuItem
       // 
       this.SetCosineFrequencyToolStripMenuItem.Name = "SetCosineFrequencyToolStripMenuItem";
+      this.SetCosineFrequencyToolStripMenuItem.Click += new System.EventHandler(this.SetFrequency1ToolStripMenuItem_Click);
       this.SetCosineFrequencyToolStripMenuItem.Size = new System.Drawing.Size(243, 22);
       this.SetCosineFrequencyToolStripMenuItem.Text = "Set Frequency of Cosine Output ";
       // 
       // SetSineFrequencyToolStripMenuItem
       // 
       this.SetSineFrequencyToolStripMenuItem.Name = "SetSineFrequencyToolStripMenuItem";
+      this.SetSineFrequencyToolStripMenuItem.Click += new System.EventHandler(this.SetFrequency0ToolStripMenuItem_Click);
       this.SetSineFrequencyToolStripMenuItem.Size = new System.Drawing.Size(243, 22);
       this.SetSineFrequencyToolStripMenuItem.Text = "Set Frequency of Sine Output ";
       // 
@@ -772,6 +784,7 @@ namespace Altadex
       // SetPhase3ToolStripMenuItem
       // 
       this.SetPhase3ToolStripMenuItem.Name = "SetPhase3ToolStripMenuItem";
+      this.SetPhase3ToolStripMenuItem.Click += new System.EventHandler(this.SetPhase3ToolStripMenuItem_Click);
       this.SetPhase3ToolStripMenuItem.Size = new System.Drawing.Size(218, 22);
       this.SetPhase3ToolStripMenuItem.Text = "Set Output 3 Phase";
       this.SetPhase3ToolStripMenuItem.Visible = false;
@@ -779,6 +792,7 @@ namespace Altadex
       // SetPhase2ToolStripMenuItem
       // 
       this.SetPhase2ToolStripMenuItem.Name = "SetPhase2ToolStripMenuItem";
+      this.SetPhase2ToolStripMenuItem.Click += new System.EventHandler(this.SetPhase2ToolStripMenuItem_Click);
       this.SetPhase2ToolStripMenuItem.Size = new System.Drawing.Size(218, 22);
       this.SetPhase2ToolStripMenuItem.Text = "Set Output 2 Phase";
       this.SetPhase2ToolStripMenuItem.Visible = false;
@@ -786,12 +800,14 @@ namespace Altadex
       // SetCosinePhaseToolStripMenuItem
       // 
       this.SetCosinePhaseToolStripMenuItem.Name = "SetCosinePhaseToolStripMenuItem";
+      this.SetCosinePhaseToolStripMenuItem.Click += new System.EventHandler(this.SetPhase1ToolStripMenuItem_Click);
       this.SetCosinePhaseToolStripMenuItem.Size = new System.Drawing.Size(218, 22);
       this.SetCosinePhaseToolStripMenuItem.Text = "Set Phase of Cosine Output";
       // 
       // SetSinePhaseToolStripMenuItem
       // 
       this.SetSinePhaseToolStripMenuItem.Name = "SetSinePhaseToolStripMenuItem";
+      this.SetSinePhaseToolStripMenuItem.Click += new System.EventHandler(this.SetPhase0ToolStripMenuItem_Click);
       this.SetSinePhaseToolStripMenuItem.Size = new System.Drawing.Size(218, 22);
       this.SetSinePhaseToolStripMenuItem.Text = "Set Phase of Sine Output";
       // 
@@ -805,6 +821,7 @@ namespace Altadex
       // SetOutput3AmplitudeToolStripMenuItem
       // 
       this.SetOutput3AmplitudeToolStripMenuItem.Name = "SetOutput3AmplitudeToolStripMenuItem";
+      this.SetOutput3AmplitudeToolStripMenuItem.Click += new System.EventHandler(this.SetAmplitude3ToolStripMenuItem_Click);
       this.SetOutput3AmplitudeToolStripMenuItem.Size = new System.Drawing.Size(242, 22);
       this.SetOutput3AmplitudeToolStripMenuItem.Text = "Set Output 3 Amplitude";
       this.SetOutput3AmplitudeToolStripMenuItem.Visible = false;
@@ -812,6 +829,7 @@ namespace Altadex
       // SetOutput2AmplitudeToolStripMenuItem
       // 
       this.SetOutput2AmplitudeToolStripMenuItem.Name = "SetOutput2AmplitudeToolStripMenuItem";
+      this.SetOutput2AmplitudeToolStripMenuItem.Click += new System.EventHandler(this.SetAmplitude2ToolStripMenuItem_Click);
       this.SetOutput2AmplitudeToolStripMenuItem.Size = new System.Drawing.Size(242, 22);
       this.SetOutput2AmplitudeToolStripMenuItem.Text = "Set Output 2 Amplitude";
       this.SetOutput2AmplitudeToolStripMenuItem.Visible = false;
@@ -819,12 +837,14 @@ namespace Altadex
       // SetCosineOutputAmplitudeToolStripMenuItem
       // 
       this.SetCosineOutputAmplitudeToolStripMenuItem.Name = "SetCosineOutputAmplitudeToolStripMenuItem";
+      this.SetCosineOutputAmplitudeToolStripMenuItem.Click += new System.EventHandler(this.SetAmplitude1ToolStripMenuItem_Click);
       this.SetCosineOutputAmplitudeToolStripMenuItem.Size = new System.Drawing.Size(242, 22);
       this.SetCosineOutputAmplitudeToolStripMenuItem.Text = "Set  Amplitude of Cosine Output ";
       // 
       // SetSineOutputAmplitudeToolStripMenuItem
       // 
       this.SetSineOutputAmplitudeToolStripMenuItem.Name = "SetSineOutputAmplitudeToolStripMenuItem";
+      this.SetSineOutputAmplitudeToolStripMenuItem.Click += new System.EventHandler(this.SetAmplitude0ToolStripMenuItem_Click);
       this.SetSineOutputAmplitudeToolStripMenuItem.Size = new System.Drawing.Size(242, 22);
       this.SetSineOutputAmplitudeToolStripMenuItem.Text = "Set Amplitude of Sine Output ";
       // 
@@ -838,12 +858,14 @@ namespace Altadex
       // SetGroup1ToolStripMenuItem
       // 
       this.SetGroup1ToolStripMenuItem.Name = "SetGroup1ToolStripMenuItem";
+      this.SetGroup1ToolStripMenuItem.Click += new System.EventHandler(this.SetGroup1ToolStripMenuItem_Click);
       this.SetGroup1ToolStripMenuItem.Size = new System.Drawing.Size(234, 22);
       this.SetGroup1ToolStripMenuItem.Text = "Set COM Port Number";
       // 
       // SetGroup0ToolStripMenuItem
       // 
       this.SetGroup0ToolStripMenuItem.Name = "SetGroup0ToolStripMenuItem";
+      this.SetGroup0ToolStripMenuItem.Click += new System.EventHandler(this.SetGroup0ToolStripMenuItem_Click);
       this.SetGroup0ToolStripMenuItem.Size = new System.Drawing.Size(234, 22);
       this.SetGroup0ToolStripMenuItem.Text = " Set Group 0 COM Port Number";
       this.SetGroup0ToolStripMenuItem.Visible = false;
@@ -851,6 +873,7 @@ namespace Altadex
       // ViewAvailableCOMPortsToolStripMenuItem
       // 
       this.ViewAvailableCOMPortsToolStripMenuItem.Name = "ViewAvailableCOMPortsToolStripMenuItem";
+      this.ViewAvailableCOMPortsToolStripMenuItem.Click += new System.EventHandler(this.ViewAvailableCOMPortsToolStripMenuItem_Click);
       this.ViewAvailableCOMPortsToolStripMenuItem.Size = new System.Drawing.Size(234, 22);
       this.ViewAvailableCOMPortsToolStripMenuItem.Text = "View Available COM Ports";
       // 
@@ -864,12 +887,14 @@ namespace Altadex
       // ClearComputerDisplayToolStripMenuItem
       // 
       this.ClearComputerDisplayToolStripMenuItem.Name = "ClearComputerDisplayToolStripMenuItem";
+      this.ClearComputerDisplayToolStripMenuItem.Click += new System.EventHandler(this.ClearComputerDisplayToolStripMenuItem_Click);
       this.ClearComputerDisplayToolStripMenuItem.Size = new System.Drawing.Size(277, 22);
       this.ClearComputerDisplayToolStripMenuItem.Text = "Clear Computer Display";
       // 
       // ClearSettingsToFactoryDefaultsToolStripMenuItem
       // 
       this.ClearSettingsToFactoryDefaultsToolStripMenuItem.Name = "ClearSettingsToFactoryDefaultsToolStripMenuItem";
+      this.ClearSettingsToFactoryDefaultsToolStripMenuItem.Click += new System.EventHandler(this.ClearSettingsToFactoryDefaultsToolStripMenuItem_Click);
       this.ClearSettingsToFactoryDefaultsToolStripMenuItem.Size = new System.Drawing.Size(277, 22);
       this.ClearSettingsToFactoryDefaultsToolStripMenuItem.Text = "Clear 2918  (Restores Factory Defaults)";
       // 
@@ -890,6 +915,7 @@ namespace Altadex
       // SaveCurrentSettingsToolStripMenuItem
       // 
       this.SaveCurrentSettingsToolStripMenuItem.Name = "SaveCurrentSettingsToolStripMenuItem";
+      this.SaveCurrentSettingsToolStripMenuItem.Click += new System.EventHandler(this.SaveCurrentSettingsToolStripMenuItem_Click);
       this.SaveCurrentSettingsToolStripMenuItem.Size = new System.Drawing.Size(300, 22);
       this.SaveCurrentSettingsToolStripMenuItem.Text = "Save 2918 Settings to EEPROM";
       // 
@@ -911,6 +937,7 @@ namespace Altadex
       // QueryCurrent1940ASettingsToolStripMenuItem
       // 
       this.QueryCurrent1940ASettingsToolStripMenuItem.Name = "QueryCurrent1940ASettingsToolStripMenuItem";
+      this.QueryCurrent1940ASettingsToolStripMenuItem.Click += new System.EventHandler(this.DisplayCurrentSettingsToolStripMenuItem_Click);
       this.QueryCurrent1940ASettingsToolStripMenuItem.Size = new System.Drawing.Size(316, 22);
       this.QueryCurrent1940ASettingsToolStripMenuItem.Text = "Display Current Settings (Volatile RAM)";
       this.QueryCurrent1940ASettingsToolStripMenuItem.Visible = false;
@@ -918,6 +945,7 @@ namespace Altadex
       // QueryBackupSettingsToolStripMenuItem
       // 
       this.QueryBackupSettingsToolStripMenuItem.Name = "QueryBackupSettingsToolStripMenuItem";
+      this.QueryBackupSettingsToolStripMenuItem.Click += new System.EventHandler(this.DisplayBackupSettingsToolStripMenuItem_Click);
       this.QueryBackupSettingsToolStripMenuItem.Size = new System.Drawing.Size(316, 22);
       this.QueryBackupSettingsToolStripMenuItem.Text = "Display Backup Settings  (Non-Volatile EEPROM) ";
       this.QueryBackupSettingsToolStripMenuItem.Visible = false;
@@ -932,12 +960,14 @@ namespace Altadex
       // SendACommandToGroup1ToolStripMenuItem
       // 
       this.SendACommandToGroup1ToolStripMenuItem.Name = "SendACommandToGroup1ToolStripMenuItem";
+      this.SendACommandToGroup1ToolStripMenuItem.Click += new System.EventHandler(this.SendACommandToGroup1ToolStripMenuItem_Click);
       this.SendACommandToGroup1ToolStripMenuItem.Size = new System.Drawing.Size(222, 22);
       this.SendACommandToGroup1ToolStripMenuItem.Text = "Send a Command to 2918";
       // 
       // SendACommandToGroup0ToolStripMenuItem
       // 
       this.SendACommandToGroup0ToolStripMenuItem.Name = "SendACommandToGroup0ToolStripMenuItem";
+      this.SendACommandToGroup0ToolStripMenuItem.Click += new System.EventHandler(this.SendACommandToGroup0ToolStripMenuItem_Click);
       this.SendACommandToGroup0ToolStripMenuItem.Size = new System.Drawing.Size(222, 22);
       this.SendACommandToGroup0ToolStripMenuItem.Text = "Send a Command to Group 0";
       this.SendACommandToGroup0ToolStripMenuItem.Visible = false;
@@ -988,6 +1018,7 @@ namespace Altadex
       this.QueryButton.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.0f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
       this.QueryButton.Location = new System.Drawing.Point(393, 486);
       this.QueryButton.Name = "QueryButton";
+      this.QueryButton.Click += new System.EventHandler(this.DisplayCurrentSettingsButton_Click);
       this.QueryButton.Size = new System.Drawing.Size(185, 27);
       this.QueryButton.TabIndex = 4;
       this.QueryButton.Text = "Display Current Settings";
@@ -1142,6 +1173,7 @@ namespace Altadex
       this.Controls.Add(this.QueryButton);
       this.Controls.Add(this.MenuStrip1);
       this.Name = "Form1";
+      this.Load += new System.EventHandler(this.Form1_Load);
       this.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen;
       this.Text = "SOF8_2918";
       this.GroupBox4.ResumeLayout(false);
@@ -1157,5 +1189,131 @@ namespace Altadex
       this.ResumeLayout(false);
       this.PerformLayout();
     }
+
+    /// <summary>
+    /// Required designer variable.
+    /// </summary>
+    private System.ComponentModel.IContainer components = null;
+
+    /// <summary>
+    /// Clean up any resources being used.
+    /// </summary>
+    /// <param name="disposing">true if managed resources should be disposed; otherwise, false.</param>
+    protected override void Dispose(bool disposing)
+    {
+      if (disposing && (components != null))
+      {
+        components.Dispose();
+      }
+      base.Dispose(disposing);
+    }
+
+    internal System.Windows.Forms.TextBox ComGp1;
+    internal System.Windows.Forms.Label Label9;
+    internal System.Windows.Forms.GroupBox GroupBox4;
+    internal System.Windows.Forms.CheckBox CheckBox2;
+    internal System.Windows.Forms.TextBox Freq2Hex;
+    internal System.Windows.Forms.TextBox Amp2Hex;
+    internal System.Windows.Forms.TextBox Phase2Hex;
+    internal System.Windows.Forms.TextBox Amp2;
+    internal System.Windows.Forms.Label Amplitude2;
+    internal System.Windows.Forms.TextBox Phase2;
+    internal System.Windows.Forms.TextBox Freq2;
+    internal System.Windows.Forms.Label Label3;
+    internal System.Windows.Forms.Label Label4;
+    internal System.Windows.Forms.GroupBox GroupBox3;
+    internal System.Windows.Forms.CheckBox CheckBox3;
+    internal System.Windows.Forms.TextBox Freq3Hex;
+    internal System.Windows.Forms.TextBox Amp3Hex;
+    internal System.Windows.Forms.TextBox Phase3Hex;
+    internal System.Windows.Forms.TextBox Amp3;
+    internal System.Windows.Forms.Label Amplitude3;
+    internal System.Windows.Forms.TextBox Phase3;
+    internal System.Windows.Forms.TextBox Freq3;
+    internal System.Windows.Forms.Label Label2;
+    internal System.Windows.Forms.Label Label1;
+    internal System.Windows.Forms.TextBox ComGp0;
+    internal System.Windows.Forms.Label Label10;
+    internal System.Windows.Forms.GroupBox GroupBox6;
+    internal System.Windows.Forms.CheckBox CheckBox0;
+    internal System.Windows.Forms.TextBox Freq0Hex;
+    internal System.Windows.Forms.TextBox Amp0Hex;
+    internal System.Windows.Forms.TextBox Phase0Hex;
+    internal System.Windows.Forms.TextBox Amp0;
+    internal System.Windows.Forms.Label Amplitude0;
+    internal System.Windows.Forms.TextBox Phase0;
+    internal System.Windows.Forms.TextBox Freq0;
+    internal System.Windows.Forms.Label Label7;
+    internal System.Windows.Forms.Label Label8;
+    internal System.Windows.Forms.GroupBox GroupBox5;
+    internal System.Windows.Forms.CheckBox CheckBox1;
+    internal System.Windows.Forms.TextBox Freq1Hex;
+    internal System.Windows.Forms.TextBox Amp1Hex;
+    internal System.Windows.Forms.TextBox Phase1Hex;
+    internal System.Windows.Forms.TextBox Amp1;
+    internal System.Windows.Forms.Label Amplitude1;
+    internal System.Windows.Forms.TextBox Phase1;
+    internal System.Windows.Forms.TextBox Freq1;
+    internal System.Windows.Forms.Label Label5;
+    internal System.Windows.Forms.Label Label6;
+    internal System.Windows.Forms.MenuStrip MenuStrip1;
+    internal System.Windows.Forms.ToolStripMenuItem FileToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem LoadFromFileToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem LoadFromFileToRAMTableToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SaveToFileToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem AppendSettingsToFileToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem ExitToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem AttenuationToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem Set3FrequencyToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem Set2FrequencyToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SetCosineFrequencyToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SetSineFrequencyToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem FrequencyToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SetPhase3ToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SetPhase2ToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SetCosinePhaseToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SetSinePhaseToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem AmplitudeToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SetOutput3AmplitudeToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SetOutput2AmplitudeToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SetCosineOutputAmplitudeToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SetSineOutputAmplitudeToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem COMPortToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SetGroup1ToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SetGroup0ToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem ViewAvailableCOMPortsToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem UtilityToolStripMenuItem1;
+    internal System.Windows.Forms.ToolStripMenuItem ClearComputerDisplayToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem ClearSettingsToFactoryDefaultsToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem ClearExternalClockFrequencyToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SaveToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SaveCurrentSettingsToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SaveExternalClockFrequencyToConfigFileToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem CommandToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem QueryCurrent1940ASettingsToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem QueryBackupSettingsToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem CommandToolStripMenuItem1;
+    internal System.Windows.Forms.ToolStripMenuItem SendACommandToGroup1ToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SendACommandToGroup0ToolStripMenuItem;
+    private System.Windows.Forms.ToolStripMenuItem _DisplayCurrentSettingsToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem ClockToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem EnterExternalClockFrequencyToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem Set2918ToExternalClockOperationToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem Set2918ToInternalClockOperationToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem SetClockMultiplierForExternalClockToolStripMenuItem;
+    internal System.Windows.Forms.Button QueryButton;
+    internal System.Windows.Forms.TextBox CommandBox;
+    internal System.Windows.Forms.TextBox ResponseBox;
+    internal System.Windows.Forms.Label CmdLabel;
+    internal System.Windows.Forms.Label RespLabel;
+    internal System.Windows.Forms.Label InstLabel;
+    internal System.Windows.Forms.OpenFileDialog LoadSettings;
+    internal System.Windows.Forms.SaveFileDialog SaveSettings;
+    internal System.Windows.Forms.Label ClockLabel;
+    internal System.Windows.Forms.TextBox Kp;
+    internal System.Windows.Forms.TextBox ClockSource;
+    internal System.Windows.Forms.Label KpLabel;
+    internal System.Windows.Forms.TextBox ExternalClockFrequency;
+    internal System.Windows.Forms.Label ExternalClockFrequencyLabel;
   }
 }

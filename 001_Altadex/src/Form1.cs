@@ -12,6 +12,16 @@ namespace Altadex
 {
 	public partial class Form1 : System.Windows.Forms.Form
 	{
+		int ComGp1Variable;
+		int ComGp0Variable;
+		string ExternalClockFrequencyVariable;
+		int StopRamLoad;
+
+		public Form1()
+		{
+			InitializeComponent();
+		}
+
 		internal virtual System.Windows.Forms.ToolStripMenuItem DisplayCurrentSettingsToolStripMenuItem {
             [System.Diagnostics.DebuggerNonUserCode()]
 			get {
@@ -23,12 +33,12 @@ namespace Altadex
 				// The handler is detached from the old item before a new one is attached, so a
 				// replaced item stops invoking it and the handler is never attached twice.
 				if (_DisplayCurrentSettingsToolStripMenuItem != null) {
-					_DisplayCurrentSettingsToolStripMenuItem.Click -= DisplayCurrentSettingsToolStripMenuItem_Click_1;
+					_DisplayCurrentSettingsToolStripMenuItem.Click -= DisplayCurrentSettingsButton_Click;
 				}
 
 				_DisplayCurrentSettingsToolStripMenuItem = value;
 				if (_DisplayCurrentSettingsToolStripMenuItem != null) {
-					_DisplayCurrentSettingsToolStripMenuItem.Click += DisplayCurrentSettingsToolStripMenuItem_Click_1;
+					_DisplayCurrentSettingsToolStripMenuItem.Click += DisplayCurrentSettingsButton_Click;
 				}
 			}
 		}
@@ -870,6 +880,193 @@ namespace Altadex
 
 			return true;
 
+		}
+
+		private void ViewAvailableCOMPortsToolStripMenuItem_Click(object sender, System.EventArgs e)
+		{
+			string s = "";
+			foreach (string PortName in My.MyProject.Computer.Ports.SerialPortNames)
+			{
+				s = s + "  " + PortName;
+			}
+			// With no ports, the box shows an empty message.
+			Interaction.MsgBox(s, MsgBoxStyle.OkOnly, "COM Ports on This Computer");
+		}
+
+		public bool VerifyPhase(string Phase)
+		{
+			try
+			{
+				// Valid phase words run from 0 to 16383, the 14-bit range.
+				var NumericValue = Conversions.ToDouble(Phase);
+				if (NumericValue > 16383)
+				{
+					Interaction.MsgBox("Phase too Large", MsgBoxStyle.OkOnly);
+					return false;
+				}
+				if (NumericValue < 0)
+				{
+					Interaction.MsgBox("Phase too Small", MsgBoxStyle.OkOnly);
+					return false;
+				}
+			}
+			catch (Exception ex)
+			{
+				if (Operators.CompareString(Phase, "", false) != 0)
+				{
+					Interaction.MsgBox("Bad Phase Entry. Do not enter measurement units like Degrees. Only integer numbers can be entered. ", MsgBoxStyle.OkOnly);
+				}
+				return false;
+			}
+			return true;
+		}
+
+		public bool VerifyAmplitude(string Amplitude)
+		{
+			try
+			{
+				// Valid amplitude words run from 0 to 1023, the 10-bit range.
+				var NumericValue = Conversions.ToDouble(Amplitude);
+				if (NumericValue > 1023)
+				{
+					Interaction.MsgBox("Amplitude is too Large", MsgBoxStyle.OkOnly);
+					return false;
+				}
+				if (NumericValue < 0)
+				{
+					Interaction.MsgBox("Amplitude is too Small", MsgBoxStyle.OkOnly);
+					return false;
+				}
+			}
+			catch (Exception ex)
+			{
+				if (Operators.CompareString(Amplitude, "", false) != 0)
+				{
+					Interaction.MsgBox("Bad Amplitude Entry. Do not enter measurement unit characters like %. Only integer numbers can be entered. ", MsgBoxStyle.OkOnly);
+				}
+				return false;
+			}
+			return true;
+		}
+
+		public bool VerifyScriptLine(string Freq, string PhaseHex, string AmpHex, int Chan)
+		{
+			if (Freq == "" | PhaseHex == "" | AmpHex == "")
+			{
+				Interaction.MsgBox(" Frequency, Phase or Amplitude display field is empty so Channel " + Conversions.ToString(Chan) + " settings were not saved to a Script File.", MsgBoxStyle.OkOnly, "Script File Processing");
+				return false;
+			}
+			return true;
+		}
+
+		/// <summary>
+		/// Sends one 29-character line: output digit at 0, frequency at 2-12, phase at 14-18,
+		/// amplitude at 20-23 and dwell seconds at 25-28. Output 0 is the sine output (S) and 1 the
+		/// cosine output (C), as their menus send them. Nothing is sent unless every field passes.
+		/// </summary>
+		public bool ScriptLineProcessor(string line)
+		{
+			string Chan;
+			int Dwell;
+
+			switch (line.Substring(0, 1))
+			{
+				case "0":
+					Chan = "S";
+					break;
+				case "1":
+					Chan = "C";
+					break;
+				case "2":
+				case "3":
+					Chan = line.Substring(0, 1);
+					break;
+				default:
+					Interaction.MsgBox("Error in Script File", MsgBoxStyle.OkOnly, "Script File Processor");
+					return false;
+			}
+
+			string Freq = line.Substring(2, 11);
+			string Phase = line.Substring(14, 5);
+			string Amp = line.Substring(20, 4);
+			if (!VerifyFreq(Freq) || !VerifyPhase(Phase) || !VerifyAmplitude(Amp)) return false;
+
+			if (!int.TryParse(line.Substring(25, 4), out Dwell) || Dwell < 0 || Dwell > 9999)
+			{
+				Interaction.MsgBox("Bad Dwell Number, must be between 0000 and 9999 seconds", MsgBoxStyle.OkOnly, "Script File Error");
+				return false;
+			}
+
+			string PortName = "COM" + ComGp1.Text;
+			foreach (string CommandStr in new[] { "f" + Chan + " " + Freq, "P" + Chan + " " + Phase, "V" + Chan + " " + Amp })
+			{
+				CommandBox.Text = CommandStr + Constants.vbCrLf;
+				ResponseBox.Text = SendToPort(CommandStr + Constants.vbCrLf, PortName, 1);
+				if (ResponseBox.Text.IndexOf("timed", StringComparison.OrdinalIgnoreCase) >= 0) return false;
+			}
+
+			// The dwell keeps the window responding while it waits.
+			var DwellWatch = Stopwatch.StartNew();
+			do
+			{
+				Application.DoEvents();
+			}
+			while (DwellWatch.ElapsedMilliseconds < Dwell * 1000);
+			return true;
+		}
+
+		/// <summary>
+		/// Takes the reply's frequency field, MHz as "000.0000000".
+		/// </summary>
+		public string ComputeFrequency(string Frequency)
+		{
+			return Conversions.ToDouble(Frequency).ToString("n7");
+		}
+
+		/// <summary>
+		/// Takes the reply's phase word, "00000", and gives degrees: N*360/16384.
+		/// </summary>
+		public string ComputePhase(string Phase)
+		{
+			return Conversions.ToString(Conversions.ToInteger(Phase) * 360.0 / 16384);
+		}
+
+		/// <summary>
+		/// Takes the reply's amplitude word, "0000", and gives percent of full scale: N*100/1023.
+		/// </summary>
+		public string ComputeAmplitude(string Amplitude)
+		{
+			return Conversions.ToString(Conversions.ToInteger(Amplitude) * 100.0 / 1023);
+		}
+
+		/// <summary>
+		/// Runs SerCom.SendCommandToSerial on a new thread and polls Done for at most 5 seconds,
+		/// letting the window handle its events meanwhile. Callers get the reply or a "COM Timed
+		/// Out" text, never an empty string.
+		/// </summary>
+		public string SendToPort(string Cmd, string Port, int Type)
+		{
+			var Data = new DataToSend(Cmd, Port, Type);
+			var SerialComDevice = new SerCom();
+			var SerialCommThreaded = new System.Threading.Thread(SerialComDevice.SendCommandToSerial);
+			SerialCommThreaded.Start(Data);
+
+			var WatchDog = Stopwatch.StartNew();
+			do
+			{
+				Application.DoEvents();
+				if (WatchDog.ElapsedMilliseconds > 5000)
+				{
+					return "COM Timed Out in SerialToPort Function";
+				}
+			}
+			while (!SerialComDevice.Done);
+
+			if (SerialComDevice.ReturnedData != "")
+			{
+				return SerialComDevice.ReturnedData;
+			}
+			return "COM Timed Out in SendToPort Function";
 		}
 	}
 }
