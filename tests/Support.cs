@@ -109,4 +109,43 @@ namespace Altadex.Tests
 			Ticker.Dispose();
 		}
 	}
+
+	/// <summary>
+	/// 001_Altadex's counterpart of tests/Support.vb's PartTests: Form1 shown, with the stand-in
+	/// for the part behind COM4. Click runs a menu item with its dialogs answered; Check gives an
+	/// entry rule's answer and the messages it showed.
+	/// </summary>
+	public abstract class PartTests : IDisposable
+	{
+		protected readonly Form1 Form = new Form1();
+		protected readonly Instrument Stand;
+
+		protected PartTests(string Part)
+		{
+			Stand = new Instrument(Part);
+			Form.Show();
+		}
+
+		protected Dialogs Click(ToolStripItem Item, params string[] Answers)
+		{
+			var Seen = new Dialogs(Form, Answers);
+			Item.PerformClick();
+			Seen.Dispose();
+			return Seen;
+		}
+
+		protected string Check(Func<string, bool> Rule, string Entry)
+		{
+			using (var Seen = new Dialogs(Form, "OK"))
+			{
+				return Rule(Entry) + " " + Seen.AllSeen();
+			}
+		}
+
+		public void Dispose()
+		{
+			Form.Dispose();
+			Stand.Dispose();
+		}
+	}
 }

@@ -124,3 +124,41 @@ Public Class Dialogs
         Ticker.Dispose()
     End Sub
 End Class
+
+''' <summary>
+''' A part's tests: its Form1 shown, with the stand-in for the part behind the given ports and the
+''' start's dialogs answered (Started keeps what they showed). Click runs a menu item or button
+''' with its dialogs answered; Check gives an entry rule's answer and the messages it showed.
+''' </summary>
+Public MustInherit Class PartTests
+    Implements IDisposable
+
+    Protected ReadOnly Form As New Altadex.Form1()
+    Protected ReadOnly Stand As Instrument
+    Protected ReadOnly Started As Dialogs
+
+    Protected Sub New(ByVal Part As String, ByVal ParamArray Ports As String())
+        Stand = New Instrument(Part, Ports)
+        Started = New Dialogs(Form, "OK")
+        Form.Show()
+        Started.Dispose()
+    End Sub
+
+    Protected Function Click(ByVal Item As Object, ByVal ParamArray Answers As String()) As Dialogs
+        Dim Seen As New Dialogs(Form, Answers)
+        Item.PerformClick()
+        Seen.Dispose()
+        Return Seen
+    End Function
+
+    Protected Function Check(ByVal Rule As Func(Of String, Boolean), ByVal Entry As String) As String
+        Using Seen As New Dialogs(Form, "OK")
+            Return Rule(Entry) & " " & Seen.AllSeen()
+        End Using
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.Dispose()
+        Stand.Dispose()
+    End Sub
+End Class

@@ -5,28 +5,10 @@ using Xunit;
 namespace Altadex.Tests
 {
 	/// <summary>Each job of 001_Altadex through its own menu item or button, with the stand-in on COM4.</summary>
-	public class JobTests : IDisposable
+	public class JobTests : PartTests
 	{
-		private readonly Instrument Stand = new Instrument("001");
-		private readonly Form1 Form = new Form1();
-
-		public JobTests()
+		public JobTests() : base("001")
 		{
-			Form.Show();
-		}
-
-		public void Dispose()
-		{
-			Form.Dispose();
-			Stand.Dispose();
-		}
-
-		private Dialogs Click(ToolStripItem Item, params string[] Answers)
-		{
-			var Seen = new Dialogs(Form, Answers);
-			Item.PerformClick();
-			Seen.Dispose();
-			return Seen;
 		}
 
 		private void Query()

@@ -4,28 +4,10 @@ using Xunit;
 namespace Altadex.Tests
 {
 	/// <summary>The entry checks and the reply parser that 001_Altadex's jobs rest on.</summary>
-	public class RuleTests : IDisposable
+	public class RuleTests : PartTests
 	{
-		private readonly Instrument Stand = new Instrument("002");
-		private readonly Form1 Form = new Form1();
-
-		public RuleTests()
+		public RuleTests() : base("002")
 		{
-			Form.Show();
-		}
-
-		public void Dispose()
-		{
-			Form.Dispose();
-			Stand.Dispose();
-		}
-
-		private string Check(Func<string, bool> Rule, string Entry)
-		{
-			using (var Seen = new Dialogs(Form, "OK"))
-			{
-				return Rule(Entry) + " " + Seen.AllSeen();
-			}
 		}
 
 		[Fact]

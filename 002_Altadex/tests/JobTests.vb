@@ -2,28 +2,13 @@ Imports Xunit
 
 ''' <summary>Each job of 002_Altadex through its own menu item, with stand-ins on COM4 (Group 1) and COM5 (Group 0).</summary>
 Public Class JobTests
-    Implements IDisposable
-
-    Private ReadOnly Stand As New Instrument("002", "COM4", "COM5")
-    Private ReadOnly Form As New Altadex.Form1()
+    Inherits PartTests
 
     Public Sub New()
-        Form.Show()
+        MyBase.New("002", "COM4", "COM5")
         Form.ComGp1.Text = "4"
         Form.ComGp0.Text = "5"
     End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Form.Dispose()
-        Stand.Dispose()
-    End Sub
-
-    Private Function Click(ByVal Item As ToolStripMenuItem, ByVal ParamArray Answers As String()) As Dialogs
-        Dim Seen As New Dialogs(Form, Answers)
-        Item.PerformClick()
-        Seen.Dispose()
-        Return Seen
-    End Function
 
     Private Function Shown() As String
         Return String.Join(" ", Form.Freq1A.Text, Form.Atten1A.Text, Form.Freq1B.Text, Form.Atten1B.Text, Form.Freq0A.Text, Form.Atten0A.Text, Form.Freq0B.Text, Form.Atten0B.Text)

@@ -2,27 +2,13 @@ Imports Xunit
 
 ''' <summary>The entry and script-line rules that 002_Altadex's jobs rest on.</summary>
 Public Class RuleTests
-    Implements IDisposable
-
-    Private ReadOnly Stand As New Instrument("002", "COM4", "COM5")
-    Private ReadOnly Form As New Altadex.Form1()
+    Inherits PartTests
 
     Public Sub New()
-        Form.Show()
+        MyBase.New("002", "COM4", "COM5")
         Form.ComGp1.Text = "4"
         Form.ComGp0.Text = "5"
     End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Form.Dispose()
-        Stand.Dispose()
-    End Sub
-
-    Private Function Check(ByVal Rule As Func(Of String, Boolean), ByVal Entry As String) As String
-        Using Seen As New Dialogs(Form, "OK")
-            Return Rule(Entry) & " " & Seen.AllSeen()
-        End Using
-    End Function
 
     <Fact>
     Public Sub FrequencyIsCheckedAtItsBounds()

@@ -2,28 +2,11 @@ Imports Xunit
 
 ''' <summary>Each job of 003_Altadex through its own menu item or button, with the stand-in on COM4.</summary>
 Public Class JobTests
-    Implements IDisposable
-
-    Private ReadOnly Stand As New Instrument("003", "COM4", "COM6")
-    Private ReadOnly Form As New Altadex.Form1()
-    Private ReadOnly Started As New Dialogs(Form, "OK")
+    Inherits PartTests
 
     Public Sub New()
-        Form.Show()
-        Started.Dispose()
+        MyBase.New("003", "COM4", "COM6")
     End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Form.Dispose()
-        Stand.Dispose()
-    End Sub
-
-    Private Function Click(ByVal Item As Object, ByVal ParamArray Answers As String()) As Dialogs
-        Dim Seen As New Dialogs(Form, Answers)
-        Item.PerformClick()
-        Seen.Dispose()
-        Return Seen
-    End Function
 
     Private Function Query(ByVal ParamArray Answers As String()) As Dialogs
         Return Click(Form.QueryButton, Answers)

@@ -2,28 +2,11 @@ Imports Xunit
 
 ''' <summary>The entry, script-file and reply rules that 003_Altadex's jobs rest on.</summary>
 Public Class RuleTests
-    Implements IDisposable
-
-    Private ReadOnly Stand As Instrument
-    Private ReadOnly Form As New Altadex.Form1()
+    Inherits PartTests
 
     Public Sub New()
-        Stand = New Instrument("003")
-        Using New Dialogs(Form, "OK")
-            Form.Show()
-        End Using
+        MyBase.New("003")
     End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Form.Dispose()
-        Stand.Dispose()
-    End Sub
-
-    Private Function Check(ByVal Rule As Func(Of String, Boolean), ByVal Entry As String) As String
-        Using Seen As New Dialogs(Form, "OK")
-            Return Rule(Entry) & " " & Seen.AllSeen()
-        End Using
-    End Function
 
     <Fact>
     Public Sub FrequencyIsCheckedAtItsBounds()

@@ -2,25 +2,11 @@ Imports Xunit
 
 ''' <summary>The entry, script-line and table-line rules that 004_Altadex's jobs rest on.</summary>
 Public Class RuleTests
-    Implements IDisposable
-
-    Private ReadOnly Stand As New Instrument("004")
-    Private ReadOnly Form As New Altadex.Form1()
+    Inherits PartTests
 
     Public Sub New()
-        Form.Show()
+        MyBase.New("004")
     End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Form.Dispose()
-        Stand.Dispose()
-    End Sub
-
-    Private Function Check(ByVal Rule As Func(Of String, Boolean), ByVal Entry As String) As String
-        Using Seen As New Dialogs(Form, "OK")
-            Return Rule(Entry) & " " & Seen.AllSeen()
-        End Using
-    End Function
 
     <Fact>
     Public Sub EntriesAreCheckedAtTheirBounds()

@@ -7,8 +7,8 @@
 ''' </summary>
 Module Instrument
     Dim Part As String
-    Dim Current As Dictionary(Of String, Double) = PowerOn()
-    Dim Saved As Dictionary(Of String, Double) = PowerOn()
+    Dim Current As Dictionary(Of String, Double)
+    Dim Saved As Dictionary(Of String, Double)
     Dim Table As New Dictionary(Of String, String)
 
     Function PowerOn() As Dictionary(Of String, Double)
