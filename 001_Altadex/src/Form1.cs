@@ -1024,19 +1024,19 @@ namespace Altadex
 		}
 
 		/// <summary>
-		/// Takes the reply's phase word, "00000", and gives degrees: N*360/16384.
+		/// Takes the reply's phase word, "00000", and gives degrees: N*360/16384, e.g. 4096 gives "90.00".
 		/// </summary>
 		public string ComputePhase(string Phase)
 		{
-			return Conversions.ToString(Conversions.ToInteger(Phase) * 360.0 / 16384);
+			return (Conversions.ToInteger(Phase) * 360.0 / 16384).ToString("n2");
 		}
 
 		/// <summary>
-		/// Takes the reply's amplitude word, "0000", and gives percent of full scale: N*100/1023.
+		/// Takes the reply's amplitude word, "0000", and gives percent of full scale: N*100/1023, e.g. 512 gives "50.0".
 		/// </summary>
 		public string ComputeAmplitude(string Amplitude)
 		{
-			return Conversions.ToString(Conversions.ToInteger(Amplitude) * 100.0 / 1023);
+			return (Conversions.ToInteger(Amplitude) * 100.0 / 1023).ToString("n1");
 		}
 
 		/// <summary>

@@ -71,7 +71,7 @@ namespace Altadex
 						while (true)
 						{
 							ReturnedData = ReturnedData + ComPort.ReadExisting();
-							if (ReturnedData.Contains("OK\r\n") | (InData.CommandToSend.Contains("QUE") & ReturnedData.EndsWith("\r\n")))
+							if (ReturnedData.Contains("OK\r\n") | (ReturnedData.Contains("Fc") & ReturnedData.EndsWith("\r\n")))
 							{
 								Thread.Sleep(100);
 								ReturnedData = ReturnedData + ComPort.ReadExisting();

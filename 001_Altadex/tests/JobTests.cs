@@ -35,7 +35,7 @@ namespace Altadex.Tests
 			Assert.Contains("OK", Form.ResponseBox.Text);
 			Click(Form.SetCosineFrequencyToolStripMenuItem, "171");
 			Query();
-			Assert.Equal("12.5000000 0 100 171.0000000 0 100", Shown());
+			Assert.Equal("12.5000000 0.00 100.0 171.0000000 0.00 100.0", Shown());
 		}
 
 		[Fact]
@@ -50,19 +50,19 @@ namespace Altadex.Tests
 		public void SetPhaseOfSineAndCosine()
 		{
 			Click(Form.SetSinePhaseToolStripMenuItem, "4096");
-			Click(Form.SetCosinePhaseToolStripMenuItem, "8192");
-			Assert.Equal("PC 8192\r\n", Form.CommandBox.Text);
+			Click(Form.SetCosinePhaseToolStripMenuItem, "16383");
+			Assert.Equal("PC 16383\r\n", Form.CommandBox.Text);
 			Query();
-			Assert.Equal("10.0000000 90 100 10.0000000 180 100", Shown());
+			Assert.Equal("10.0000000 90.00 100.0 10.0000000 359.98 100.0", Shown());
 		}
 
 		[Fact]
 		public void SetAmplitudeOfSineAndCosine()
 		{
-			Click(Form.SetSineOutputAmplitudeToolStripMenuItem, "0");
-			Click(Form.SetCosineOutputAmplitudeToolStripMenuItem, "1023");
+			Click(Form.SetSineOutputAmplitudeToolStripMenuItem, "512");
+			Click(Form.SetCosineOutputAmplitudeToolStripMenuItem, "256");
 			Query();
-			Assert.Equal("10.0000000 0 0 10.0000000 0 100", Shown());
+			Assert.Equal("10.0000000 0.00 50.0 10.0000000 0.00 25.0", Shown());
 		}
 
 		[Fact]
@@ -104,7 +104,7 @@ namespace Altadex.Tests
 			Assert.Equal("CLR\r\n", Form.CommandBox.Text);
 			Assert.Contains("OK", Form.ResponseBox.Text);
 			Query();
-			Assert.Equal("10.0000000 0 100 10.0000000 0 100", Shown());
+			Assert.Equal("10.0000000 0.00 100.0 10.0000000 0.00 100.0", Shown());
 		}
 
 		[Fact]
@@ -126,6 +126,8 @@ namespace Altadex.Tests
 			Assert.Contains("OK", Form.ResponseBox.Text);
 			Click(Form.DisplayCurrentSettingsToolStripMenuItem);
 			Assert.Equal("33.0000000", Form.Freq1.Text);
+			Click(Form.SendACommandToGroup1ToolStripMenuItem, "qr");
+			Assert.StartsWith("Fc 033.0000000", Form.ResponseBox.Text);
 		}
 
 		[Fact]
