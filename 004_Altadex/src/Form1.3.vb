@@ -756,12 +756,12 @@ Partial Public Class Form1
         'Convert phase from hex to 0 to 360 degrees
         Dim Phase As Integer = Convert.ToInt32(HexPhase, 16)
 
-        ' 14-bit phase to degrees: 2000 hex (8192) gives 180, and 3FFF gives about 359.98, the top
+        ' 14-bit phase to degrees: 2000 hex (8192) gives "180.00", and 3FFF gives "359.98", the top
         ' value VerifyPhase allows.
         Dim PhaseDegrees As Double = (Phase * 360.0) / 16384
 
 
-        Return (PhaseDegrees)
+        Return (PhaseDegrees.ToString("n2"))
 
     End Function
 
@@ -769,11 +769,11 @@ Partial Public Class Form1
         'Convert amplitude from hex to 0 to 100% degrees
         Dim Amplitude As Integer = Convert.ToInt32(HexAmplitude, 16)
 
-        ' 10-bit amplitude to percent: 3FF gives 100, and 200 hex (512) gives about 50.05.
+        ' 10-bit amplitude to percent: 3FF gives "100.0", and 200 hex (512) gives "50.0".
         Dim AttenuationPercent As Double = (Amplitude * 100.0) / (1023)
 
 
-        Return (AttenuationPercent)
+        Return (AttenuationPercent.ToString("n1"))
 
     End Function
 

@@ -39,10 +39,10 @@ Public Class JobTests
         Click(Form.SetPhase0ToolStripMenuItem, "4096")
         Click(Form.SetPhase1ToolStripMenuItem, "8192")
         Click(Form.SetPhase2ToolStripMenuItem, "0")
-        Click(Form.SetPhase3ToolStripMenuItem, "12288")
+        Click(Form.SetPhase3ToolStripMenuItem, "16383")
         Query()
-        Assert.Equal("90 180 0 270", Outputs(Form.Phase0, Form.Phase1, Form.Phase2, Form.Phase3))
-        Assert.Equal("4096 8192 0 12288", Outputs(Form.Phase0Hex, Form.Phase1Hex, Form.Phase2Hex, Form.Phase3Hex))
+        Assert.Equal("90.00 180.00 0.00 359.98", Outputs(Form.Phase0, Form.Phase1, Form.Phase2, Form.Phase3))
+        Assert.Equal("4096 8192 0 16383", Outputs(Form.Phase0Hex, Form.Phase1Hex, Form.Phase2Hex, Form.Phase3Hex))
     End Sub
 
     <Fact>
@@ -52,8 +52,7 @@ Public Class JobTests
         Click(Form.SetOutput2AmplitudeToolStripMenuItem, "512")
         Click(Form.SetOutput3AmplitudeToolStripMenuItem, "100")
         Query()
-        Assert.Equal("0 100", Outputs(Form.Amp0, Form.Amp1))
-        Assert.StartsWith("50.04", Form.Amp2.Text)
+        Assert.Equal("0.0 100.0 50.0", Outputs(Form.Amp0, Form.Amp1, Form.Amp2))
         Assert.Equal("0 1023 512 100", Outputs(Form.Amp0Hex, Form.Amp1Hex, Form.Amp2Hex, Form.Amp3Hex))
     End Sub
 
