@@ -360,7 +360,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Example: "90" gives 90 / 360 * 16384 = 4096. Math.Round rounds halves to the even neighbour.
-    ''' On a parse error the message is shown and "0" is returned.
+    ''' On a parse error the message is shown and "" is returned, which VerifyPhase refuses.
     ''' </summary>
     Public Function DegreesToBits(ByVal sDecPhase As String) As String
         Dim ValueInterim As Double
@@ -372,6 +372,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
             MsgBox("Error, Bad Phase value in DecimalToBinaryPhase Function", , "ScriptLineProcessor")
+            Return ""
         End Try
         Return Value.ToString
     End Function

@@ -20,6 +20,14 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.Altadex.Form1
         End Sub
+
+        ' Mono saves a setting that still holds its default as an empty value; setting each value
+        ' again before the settings' own save handler runs makes it write the value itself.
+        Private Sub MyApplication_Shutdown(ByVal sender As Object, ByVal e As Global.System.EventArgs) Handles Me.Shutdown
+            For Each Value As Global.System.Configuration.SettingsPropertyValue In Global.Altadex.My.MySettings.Default.PropertyValues
+                Value.PropertyValue = Value.PropertyValue
+            Next
+        End Sub
     End Class
 
 End Namespace
