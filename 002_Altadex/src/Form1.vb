@@ -16,16 +16,16 @@ Public Class Form1
 
     Private Sub SetGroup1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetGroup1ToolStripMenuItem.Click
         Dim ComGp1Display As String
-        Dim ExceptionDetected As InvalidCastException
+        Dim ExceptionDetected As Exception
         ' InputBox returns an empty string on Cancel. CInt then throws and the Catch exits without
         ' a message, so Cancel is silent.
         ComGp1Display = InputBox("Enter an Integer Number between 1 and 999", "COM Port Number for Group 1")
 
         Try
             ComGp1Variable = CInt(ComGp1Display)
-            ' Only 1 through 400 are accepted. Any other entry leaves the stored port unchanged.
+            ' Only 1 through 999 are accepted. Any other entry leaves the stored port unchanged.
             Select Case ComGp1Variable
-                Case Is > 400
+                Case Is > 999
                     MsgBox("Port Number too Large")
                     Exit Sub
                 Case Is < 1
@@ -50,17 +50,17 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same rules as Group 1: Cancel is silent and only 1 through 400 is stored.
+    ''' Same rules as Group 1: Cancel is silent and only 1 through 999 is stored.
     ''' </summary>
     Private Sub SetGroup0ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetGroup0ToolStripMenuItem.Click
         Dim ComGp0Display As String
-        Dim ExceptionDetected As InvalidCastException
+        Dim ExceptionDetected As Exception
         ComGp0Display = InputBox("Enter an Integer Number between 1 and 999", "COM Port Number for Group 0")
 
         Try
             ComGp0Variable = CInt(ComGp0Display)
             Select Case ComGp0Variable
-                Case Is > 400
+                Case Is > 999
                     MsgBox("Port Number too Large")
                     Exit Sub
                 Case Is < 1
@@ -100,7 +100,7 @@ Public Class Form1
                     ' Read the First Line
                     SettingsFile = SR.ReadLine()
                     ' Continue to read until you reach end of file
-                    Do While SettingsFile <> Nothing
+                    Do While SettingsFile IsNot Nothing
                         'Process the file Line.
                         If SettingsFile.Length >= 3 Then
                             ' Lines are fixed width; "100.500000 050.000000 20 30 0 0000" is 34
@@ -113,9 +113,8 @@ Public Class Form1
                                 End If
                             End If
                         Else
-                            ' An empty line compares equal to Nothing in the loop test and ends
-                            ' the run as if it were the end of file. Only lines of 1 or 2
-                            ' characters reach this message.
+                            ' An empty line reaches this message too, as do lines of 1 or 2
+                            ' characters.
                             MsgBox("Error, A line in the file had 1 or 2 characters. (Check the bottom of the file.)", , "Load Settings From File")
                             Exit Sub
                         End If
@@ -136,10 +135,11 @@ Public Class Form1
                     SR.Close()
                 End Using
             Catch Ex As Exception
-
+                MsgBox(Ex.Message, , "Load Settings From File")
+                Exit Sub
             End Try
-            ' Shown whenever a file was chosen and no length error exited early. That includes a
-            ' stopped run and an exception caught above.
+            ' Shown whenever a file was chosen and no length error or exception exited early. That
+            ' includes a stopped run.
             MsgBox("Completed Loading Settings from File", , "Load Settings From File")
         End If
     End Sub
@@ -285,6 +285,7 @@ Public Class Form1
             My.Computer.FileSystem.WriteAllText(SaveSettings.FileName, SettingsFile, True)
 
         Catch SettingsException As Exception
+            MsgBox(SettingsException.Message, , "Append Settings To File")
         End Try
         SaveSettings.OverwritePrompt = True
 
@@ -544,12 +545,12 @@ Public Class Form1
 
         Response = SendToPort(Cmd, PortName, 1)
 
-        ' A reply without "OK" plus CRLF is cut to 14 characters, so a timeout shows as "COM Timed
-        ' Out ".
+        ' A reply without "OK" plus CRLF is cut to at most 14 characters, so a timeout shows as
+        ' "COM Timed Out ".
         If Response.Contains("OK" & vbCrLf) Then
             ResponseBox.Text = Response & "   "
         Else
-            ResponseBox.Text = "Group 1 " & Response.Substring(0, 14) & "   "
+            ResponseBox.Text = "Group 1 " & Strings.Left(Response, 14) & "   "
         End If
 
         PortName = "COM" & ComGp0.Text
@@ -560,7 +561,7 @@ Public Class Form1
             ResponseBox.Text = ResponseBox.Text & Response
 
         Else
-            ResponseBox.Text = ResponseBox.Text & "Group 0 " & Response.Substring(0, 14) & "   "
+            ResponseBox.Text = ResponseBox.Text & "Group 0 " & Strings.Left(Response, 14) & "   "
 
         End If
 
@@ -608,7 +609,7 @@ Public Class Form1
                 Atten1B.Text = (Response.Substring(31, 1)) * 10
             End If
         Else
-            ResponseBox.Text = "Group 1 " & Response.Substring(0, 14) & "   "
+            ResponseBox.Text = "Group 1 " & Strings.Left(Response, 14) & "   "
         End If
 
 
@@ -631,7 +632,7 @@ Public Class Form1
                 Atten0B.Text = (Response.Substring(31, 1)) * 10
             End If
         Else
-            ResponseBox.Text = ResponseBox.Text & "Group 0 " & Response.Substring(0, 20)
+            ResponseBox.Text = ResponseBox.Text & "Group 0 " & Strings.Left(Response, 20)
         End If
     End Sub
     ''' <summary>
@@ -674,7 +675,7 @@ Public Class Form1
     ''' </summary>
     Public Function VerifyAttenuation(ByVal Atten As String) As Boolean
         Dim Attenint As Integer
-        Dim ExceptionDetected As InvalidCastException
+        Dim ExceptionDetected As Exception
         Try
             Attenint = CInt(Atten)
             Select Case Attenint

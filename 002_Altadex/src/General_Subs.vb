@@ -110,10 +110,11 @@ Public Class SerCom
 
                     i = 0
                     Thread.Sleep(500)
-                    ' No sleep inside this loop, so after the 500 ms wait the 101 reads run back
-                    ' to back.
+                    ' After the 500 ms wait, 101 reads about 10 ms apart give the reply about one
+                    ' more second.
                     Do
                         ReturnedData &= Port1.ReadExisting()
+                        Thread.Sleep(10)
 
                         If ReturnedData.Contains("OK" & vbCrLf) Or (ReturnedData.Contains("Fb ") And ReturnedData.EndsWith(vbCrLf)) Then
                             ' This is the behaviour expected.  Waiting on the clear command which returns many times or the UR command which returns the Sweep Stop listing 
@@ -135,14 +136,17 @@ Public Class SerCom
 
             End Select
 
-        Catch
+        Catch ex As Exception
+            ' A failed open, write or read replaces any partial reply, and "Timed" marks it as
+            ' failed for the callers.
+            ReturnedData = "COM Timed Out (port error: " & ex.Message & ")"
         Finally
             ' Runs even when the open, write or a read fails, so the port is released for the next
             ' command.
             Port1.Dispose()
         End Try
 
-        ' Set after the port is released and also after a swallowed failure, so callers polling
+        ' Set after the port is released and also after a failure, so callers polling
         ' Done always return.
         Done = True
 

@@ -55,7 +55,7 @@ Public Class RuleTests
         Using New Dialogs(Form, "20")
             Form.Set1AFrequencyToolStripMenuItem.PerformClick()
         End Using
-        Assert.Contains("Timed Out", Form.ResponseBox.Text)
+        Assert.Contains("Timed Out (port error", Form.ResponseBox.Text)
         Using Seen As New Dialogs(Form, "OK")
             Assert.False(Form.ScriptLineProcessor("020.000000 010.000000 00 00 1 0000"))
         End Using
