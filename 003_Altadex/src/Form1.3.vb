@@ -23,8 +23,8 @@ Partial Public Class Form1
         Dim S As String 'String
         S = InputBox("Enter an Integer Number between 1 and 999", "COM Port Number")
         Try
-            ' Converting an empty or non-numeric string throws InvalidCastException, which the
-            ' Catch below handles.
+            ' Converting an empty or non-numeric string throws InvalidCastException, and a number
+            ' too large for an Integer OverflowException, which the Catch below handles.
             ComGp1Variable = CType(S, Integer)
             Select Case ComGp1Variable
                 Case Is > 999
@@ -34,7 +34,7 @@ Partial Public Class Form1
                     MsgBox("Port Number too Small", MsgBoxStyle.OkOnly, "COM Port Number")
                     Exit Sub
             End Select
-        Catch ex As InvalidCastException ' I think InvalidCastException is the error that occurs when you try to convert a string to a number value
+        Catch ex As Exception ' I think InvalidCastException is the error that occurs when you try to convert a string to a number value
             ' InputBox returns "" on Cancel, so cancelling leaves the port unchanged without a
             ' message.
             If S = "" Then
@@ -57,14 +57,14 @@ Partial Public Class Form1
         Try
             ComGp0Variable = CType(S, Integer)
             Select Case ComGp0Variable
-                Case Is > 400
+                Case Is > 999
                     MsgBox("Port Number too Large")
                     Exit Sub
                 Case Is < 1
                     MsgBox("Port Number too Small")
                     Exit Sub
             End Select
-        Catch ex As InvalidCastException ' I think InvalidCastException is the error that occurs when you try to convert a string to a number value
+        Catch ex As Exception ' I think InvalidCastException is the error that occurs when you try to convert a string to a number value
             If S = "" Then
                 Exit Sub
             End If
@@ -89,9 +89,8 @@ Partial Public Class Form1
                 Using reader As New StreamReader(LoadSettings.FileName)
                     While True
                         Line = reader.ReadLine()
-                        ' Comparing a String with Nothing in VB also matches "", so a blank line
-                        ' ends the load just like end of file. Later lines are never read.
-                        If Line = Nothing Then
+                        ' Only the end of file ends the load; a blank line fails VerifyScriptFile.
+                        If Line Is Nothing Then
                             Exit While
                         End If
 

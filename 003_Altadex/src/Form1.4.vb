@@ -32,8 +32,9 @@ Partial Public Class Form1
         CommandBox.Text = Cmd
         Buf = SendToPort(Cmd, Port, 1)
         ' A failed call returns text such as the timeout message, whose first 14 characters are
-        ' "COM Timed Out ". In that case the box reads "Serial Port COM Timed Out".
-        If Buf.Contains("OK" + vbCrLf) Then ResponseBox.Text = Buf + "   " Else ResponseBox.Text = "Serial Port " + Buf.Substring(0, 14) + "   "
+        ' "COM Timed Out ". In that case the box reads "Serial Port COM Timed Out". A shorter
+        ' reply is shown whole.
+        If Buf.Contains("OK" + vbCrLf) Then ResponseBox.Text = Buf + "   " Else ResponseBox.Text = "Serial Port " + Strings.Left(Buf, 14) + "   "
     End Sub
 
 
@@ -158,8 +159,8 @@ Partial Public Class Form1
                 Exit Function
         End Select
 
-        ' Parse the Clock Source
-        Buf1 = Buf.Substring(40 - AdjustBuf, 1)
+        ' Parse the Clock Source, a hex digit: 8 + 2 reads as A
+        Buf1 = "&H" + Buf.Substring(40 - AdjustBuf, 1)
         If ((CInt(Buf1) And 2) = 2) Then
             gClockText = "External"
         Else
@@ -725,7 +726,8 @@ Partial Public Class Form1
         ' Verify that there is the correct number of tabs (5)
 
         Dim tabcount As Integer = 0
-        VerifyScriptFile = True
+        ' An empty line is no script line.
+        VerifyScriptFile = line <> ""
 
         For i As Integer = 0 To line.Length - 1 ' Check each character of the line
             If i = line.Length - 1 And line.Substring(i, 1) = vbTab Then ' Cannot end with a tab

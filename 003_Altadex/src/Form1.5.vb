@@ -17,8 +17,8 @@ Partial Public Class Form1
     Public Function TableScriptLineProcessor(ByVal line As String, ByVal Address As String, ByVal Skip As Boolean) As Boolean
         Dim CommandString As String = ""
         Dim ResponseString As String = ""
-        ' The character is compared as a number. 0 and 1 pick a table, other digits reach Case
-        ' Else, and a non-digit makes the comparison throw into the caller's Try.
+        ' Each Case value is converted to text for the comparison. 0 and 1 pick a table, and any
+        ' other character reaches Case Else.
         Select Case line.Substring(0, 1)
 
             Case Is = 0
@@ -123,7 +123,7 @@ Partial Public Class Form1
         ResponseBox.Text = SendToPort(CommandString, ComPort, 3)
 
         'deal with case of failed command transmission
-        If ResponseBox.Text.Contains("Timeout") Then
+        If ResponseBox.Text.Contains("Timeout") Or ResponseBox.Text.Contains("Timed Out") Then
             ' A timeout still returns True, so the caller moves on to the next line. Only Cancel
             ' stops the load, through StopRamLoad.
             Dim result As MsgBoxResult = MsgBox("Error, Command Timed Out", MsgBoxStyle.OkCancel, "File Error")
@@ -467,6 +467,8 @@ Partial Public Class Form1
 
         ' 1 is DialogResult.OK.
         If Result = 1 Then 'user has selected a file in LoadSettings and did not press Cancel
+            ' A Cancel in an earlier load set it to 2.
+            StopRamLoad = 0
             Try
                 Using sr As New System.IO.StreamReader(LoadSettings.FileName)
                     Dim Line As String
@@ -477,9 +479,8 @@ Partial Public Class Form1
                     ResponseBox.Text = ""  'clear the Response Box for debugging.
                     Do
                         Line = sr.ReadLine
-                        ' In VB an empty string equals Nothing, so a blank line ends the load just
-                        ' like end of file.
-                        If Line = Nothing Then Exit Do
+                        ' Only the end of file ends the load; a blank line has the wrong length.
+                        If Line Is Nothing Then Exit Do
                         If StopRamLoad = 2 Then Exit Do 'error in processing line
                         'verify length of line
                         If Line.Length <> 29 Then

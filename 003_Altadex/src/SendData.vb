@@ -87,11 +87,12 @@ Public Class SerCom
                     Loop
                 Case Is = 99  'any MISCcommand
                     Dim Count As Integer = 0
-                    ' This 500 ms is the only wait before the loop, which does not sleep between
-                    ' polls, so its 101 polls add little time.
+                    ' After this 500 ms wait, 101 polls 10 ms apart give the reply about one more
+                    ' second.
                     System.Threading.Thread.Sleep(500)
                     Do
                         ReturnedData = ReturnedData & ComPort.ReadExisting
+                        System.Threading.Thread.Sleep(10)
                         ' A QUE reply has no OK, so a trailing CrLf ends it instead.
                         If ReturnedData.Contains("OK" & vbCrLf) Or (InData.CommandToSend.Contains("QUE") And (ReturnedData.EndsWith(vbCrLf))) Then
                             System.Threading.Thread.Sleep(100)
@@ -112,7 +113,10 @@ Public Class SerCom
             End Select
 
 
-        Catch
+        Catch ex As Exception
+            ' A failed open, write or read replaces any partial reply, and "Timed" marks it as
+            ' failed for the callers.
+            ReturnedData = "COM Timed Out (port error: " & ex.Message & ")"
         Finally
             ComPort.Dispose()
         End Try

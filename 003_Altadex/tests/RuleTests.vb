@@ -80,6 +80,6 @@ Public Class RuleTests
             Assert.Contains("Error communicating with the Signal Generator", Seen.AllSeen())
         End Using
         Assert.Equal("10.00000000000", Form.Freq2.Text)
-        Assert.Contains("Timed Out", Form.ResponseBox.Text)
+        Assert.Contains("Timed Out (port error", Form.ResponseBox.Text)
     End Sub
 End Class
