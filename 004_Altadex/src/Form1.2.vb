@@ -41,7 +41,8 @@ Partial Public Class Form1
                     Exit Sub
                 Case Else
             End Select        'Comgp1Variable  
-        Catch InvalidCastException As InvalidCastException
+        Catch ex As Exception
+            ' A number too large for an Integer throws OverflowException and lands here too.
             ' Cancel returns an empty string, which also fails the conversion. It is told apart
             ' from a bad entry here so that Cancel shows no message.
             If ComGp1InputString = "" Then
@@ -58,8 +59,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same as the Group 1 handler, but for the port used by Send a Command to Group 0. The
-    ''' accepted range here is 1 to 400.
+    ''' Same as the Group 1 handler, but for the port used by Send a Command to Group 0.
     ''' </summary>
     Private Sub SetGroup0ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetGroup0ToolStripMenuItem.Click
         Dim ComGp0InputString As String
@@ -67,7 +67,7 @@ Partial Public Class Form1
         Try
             ComGp0Variable = ComGp0InputString
             Select Case ComGp0Variable
-                Case Is > 400
+                Case Is > 999
                     MsgBox("Port Number too Large")
                     Exit Sub
                 Case Is < 1
@@ -75,7 +75,7 @@ Partial Public Class Form1
                     Exit Sub
                 Case Else
             End Select        'Comgp0Variable  
-        Catch InvalidCastException As InvalidCastException
+        Catch ex As Exception
             If ComGp0InputString = "" Then
                 'The user hit cancel, do nothing
                 Exit Sub
@@ -84,7 +84,7 @@ Partial Public Class Form1
             Exit Sub
         End Try
         ' Reached only after the value passed the range check, so the stored setting is always
-        ' between 1 and 400.
+        ' between 1 and 999.
         My.Settings.ComGp0Config = ComGp0Variable
         ComGp0.Text = ComGp0Variable
     End Sub
@@ -113,9 +113,8 @@ Partial Public Class Form1
             Using streamReader As New IO.StreamReader(LoadSettings.FileName)
                 Do
                     StreamReadLineString = streamReader.ReadLine()
-                    ' In VB, comparing a String to Nothing with = is also true for "". A blank
-                    ' line therefore ends the load just as the end of the file does.
-                    If StreamReadLineString = Nothing Then
+                    ' Only the end of the file ends the load; a blank line has the wrong length.
+                    If StreamReadLineString Is Nothing Then
                         Exit Do
                     End If
                     'The following confirms we have been reading text of the correct form
@@ -148,7 +147,8 @@ Partial Public Class Form1
                 streamReader.Close()
             End Using
         Catch ex As Exception
-
+            MsgBox(ex.Message, , "Load Settings From File")
+            Exit Sub
         End Try
         MsgBox("Completed Loading Settings from File", , "Load Settings From File")
         Exit Sub
@@ -320,7 +320,7 @@ Partial Public Class Form1
             ' same output, and the loader runs them in file order.
             My.Computer.FileSystem.WriteAllText(SaveSettings.FileName, StringOut, True)
         Catch ErrorMsg As Exception
-
+            MsgBox(ErrorMsg.Message, , "Append Settings To File")
         End Try
 
         ' Restored so that Save to File again warns before replacing a file.
@@ -615,11 +615,11 @@ Partial Public Class Form1
         ReturnString = SendToPort(CommandToSend, SendCommandtoPort, 1)
 
         ' A reply containing "OK" plus CrLf is shown in full. Any other reply is treated as a port
-        ' message, and only its first 14 characters are shown after "Serial Port ".
+        ' message, and only its first 14 characters at most are shown after "Serial Port ".
         If ReturnString.Contains("OK" + vbCrLf) Then
             ResponseBox.Text = ReturnString + "   "
         Else
-            ResponseBox.Text = "Serial Port " + ReturnString.Substring(0, 14) + "   "
+            ResponseBox.Text = "Serial Port " + Strings.Left(ReturnString, 14) + "   "
         End If
 
     End Sub

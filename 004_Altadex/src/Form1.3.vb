@@ -19,7 +19,7 @@ Partial Public Class Form1
         Reply = SendToPort(SendCmd, PortName, 2)
 
         'Process the command response
-        If Reply.Length > 210 And Reply.EndsWith(vbCrLf) Then
+        If Reply.Length > If(Reply.Contains(Cmd + vbCrLf), 223, 218) And Reply.EndsWith(vbCrLf) Then
             ResponseBox.Text = Reply + "   "
 
             'Each channel line holds the frequency (8 hex digits), phase (4 hex digits) and amplitude (4 hex digits),
@@ -27,8 +27,8 @@ Partial Public Class Form1
             Dim ClockSourceHex, ClockMultiplierHex As String
             ' Contains finds the echo anywhere in the reply, but the fixed shift of 5 matches only
             ' a three-character command plus CR LF. With the echo the fields reach index 223
-            ' (clock source at 222), so the reply needs at least 224 characters. Without it they
-            ' reach index 218.
+            ' (clock source at 222), so the reply needs at least 224 characters, as the test above
+            ' asks. Without it they reach index 218.
             If Reply.Contains(Cmd + vbCrLf) = True Then
                 'The reply starts with the echoed command, so the data starts 5 characters later
 
@@ -483,21 +483,21 @@ Partial Public Class Form1
         CommandBox.Text = CommStr0
         ' Call the serial port routine to send the command
         ResponseBox.Text = SendToPort(CommStr0, PortName, 1)
-        If ResponseBox.Text.Contains("timed") Then
+        If ResponseBox.Text.IndexOf("timed", StringComparison.OrdinalIgnoreCase) >= 0 Then
             Return (False)
         End If
         ' Display the Command
         CommandBox.Text = CommStr1
         ' Call the serial port routine to send the command
         ResponseBox.Text = SendToPort(CommStr1, PortName, 1)
-        If ResponseBox.Text.Contains("timed") Then
+        If ResponseBox.Text.IndexOf("timed", StringComparison.OrdinalIgnoreCase) >= 0 Then
             Return (False)
         End If
         ' Display the Command
         CommandBox.Text = CommStr2
         ' Call the serial port routine to send the command
         ResponseBox.Text = SendToPort(CommStr2, PortName, 1)
-        If ResponseBox.Text.Contains("timed") Then
+        If ResponseBox.Text.IndexOf("timed", StringComparison.OrdinalIgnoreCase) >= 0 Then
             Return (False)
         End If
 
@@ -528,11 +528,11 @@ Partial Public Class Form1
         Dim CommString As String = ""
         Dim PortName As String = ""
         Dim CommStartLine As String
-        Dim FreqDec As Integer
+        Dim FreqDec As Long
         Dim FreqHex As String
         Dim PhaseHex As String
         Dim AmpHex As String
-        Dim FreqDec0 As Integer
+        Dim FreqDec0 As Long
         Dim FreqHex0 As String
         Dim PhaseHex0 As String
         Dim AmpHex0 As String
@@ -565,7 +565,7 @@ Partial Public Class Form1
                 'port number field.
 
 
-                FreqDec0 = CInt(line.Substring(2, 3) + line.Substring(6, 7))
+                FreqDec0 = CLng(line.Substring(2, 3) + line.Substring(6, 7))
                 ' The digits at 2–4 and 6–12 are read as one decimal accumulator value. The check
                 ' always uses the internal scale, value / 10,000,000 at most 171, so the value
                 ' must not exceed 1,710,000,000. For example "010" + "0000000" gives 100,000,000,
@@ -629,7 +629,7 @@ Partial Public Class Form1
                 CommStartLine = "t1 "
 
                 'Convert the Frequency field to Decimal
-                FreqDec = CInt(line.Substring(2, 3) + line.Substring(6, 7))
+                FreqDec = CLng(line.Substring(2, 3) + line.Substring(6, 7))
 
                 'Convert to Hex using Mircorsoft function
                 FreqHex = Hex(FreqDec)
@@ -705,7 +705,7 @@ Partial Public Class Form1
         ' Call the serial port routine to send the command
         ResponseBox.Text = SendToPort(CommString, PortName, 3)
 
-        If ResponseBox.Text.Contains("Timeout") Then
+        If ResponseBox.Text.Contains("Timeout") Or ResponseBox.Text.Contains("Timed Out") Then
             ButtonClick = MsgBox("Error, Command Timed Out", MsgBoxStyle.OkCancel, "File Error")
             ' 2 is the Cancel result of the OK/Cancel box. The function still returns True either
             ' way.
@@ -722,7 +722,7 @@ Partial Public Class Form1
 
 
         'Load In Variables
-        Dim AccumulatorDec As Integer = Convert.ToInt32(HexFrequency, 16)
+        Dim AccumulatorDec As Long = Convert.ToInt64(HexFrequency, 16)
         Dim FreqDec As Double
         Dim HextFreqDec As String
 
@@ -1047,7 +1047,7 @@ Partial Public Class Form1
                 MsgBox("Clock Multiplier too Small")
                 Exit Sub
             End If
-        Catch ex As InvalidCastException
+        Catch ex As Exception
             If MultiplierStr <> "" Then
                 MsgBox("Bad Entry. Only integers between 1 and 31 can be entered. ")
             End If
@@ -1079,7 +1079,7 @@ Partial Public Class Form1
                 ResponseBox.Text = ""
                 Do
                     StreamReadLineString = streamReader.ReadLine()
-                    If StreamReadLineString = Nothing Then Exit Do
+                    If StreamReadLineString Is Nothing Then Exit Do
                     If StopRamLoad = 2 Then Exit Do
                     If StreamReadLineString.Length <> 29 Then
                         MsgBox("Error, A line in the file had the wrong number of characters.", , "Load Settings From File")

@@ -48,6 +48,7 @@ Public Class RuleTests
         Assert.False(Form.TableScriptLineProcessor("1 010.0000000 00000 1023 0010", "0000", True))
         Assert.False(Form.TableScriptLineProcessor("0 010.0000000 00000 1023 0010", "0000", False))
         Assert.Contains("Dwell to Large", Check(Function(Line) Form.TableScriptLineProcessor(Line, "0000", True), "0 010.0000000 00000 1023 0256"))
+        Assert.Contains("Frequency too Large", Check(Function(Line) Form.TableScriptLineProcessor(Line, "0000", True), "0 300.0000000 00000 1023 0010"))
         Dim File As String = IO.Path.Combine(Stand.Folder, "unpaired.txt")
         IO.File.WriteAllLines(File, {"0 010.0000000 00000 1023 0010", "0 020.0000000 00000 1023 0010"})
         Using Seen As New Dialogs(Form, File, "OK", "OK")
@@ -66,5 +67,12 @@ Public Class RuleTests
             Assert.Contains("wrong number of characters", Seen.AllSeen())
         End Using
         Assert.Equal("", Form.CommandBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub NoInstrumentStopsScriptAndTableLines()
+        Form.ComGp1.Text = "9"
+        Assert.Equal("False ", Check(AddressOf Form.ScriptLineProcessor, "0 010.0000000 00000 1023 0000"))
+        Assert.Contains("Command Timed Out", Check(Function(Line) Form.TableScriptLineProcessor(Line, "0000", True), "0 010.0000000 00000 1023 0010"))
     End Sub
 End Class
