@@ -61,7 +61,8 @@ namespace Altadex
 			NewValueStr = Interaction.InputBox("Enter an Integer Number between 1 and 999", "COM Port Number");
 			try
             {
-				// An empty or non-numeric entry throws InvalidCastException here. The settings and
+				// An empty or non-numeric entry throws InvalidCastException here, and a number too
+				// large for an int OverflowException. The settings and
 				// the label are only updated after the range checks pass.
 				ComGp1Variable = Conversions.ToInteger(NewValueStr);
 
@@ -80,7 +81,7 @@ namespace Altadex
 				}
 
 			}
-			catch (InvalidCastException ex)
+			catch (Exception ex)
             {
 				// A cancelled input box returns an empty string, so cancelling closes quietly
 				// without an error message.
@@ -109,8 +110,7 @@ namespace Altadex
 
 				switch (ComGp0Variable)
 				{
-					// The upper limit for this group is 400, while the prompt text says 999.
-					case var @case when @case > 400:
+					case var @case when @case > 999:
 						{
 							Interaction.MsgBox("Port Number too Large", MsgBoxStyle.OkOnly);
 							return;
@@ -123,7 +123,7 @@ namespace Altadex
 				}
 
 			}
-			catch (InvalidCastException ex)
+			catch (Exception ex)
 			{
 				// Empty input means the dialog was cancelled, so no message is shown.
 				if (Operators.CompareString(NewValueStr, "", false) != 0)
@@ -158,8 +158,8 @@ namespace Altadex
 						{
 							InputLine = sr.ReadLine();
 							// ReadLine returns null only at end of stream, so this is the loop's
-							// normal exit.
-							if (Operators.CompareString(InputLine, null, false) == 0)
+							// normal exit. A blank line has the wrong length below.
+							if (InputLine == null)
 								break;
 
 							// Each line must be exactly 29 characters, the width the save routines
@@ -191,6 +191,8 @@ namespace Altadex
 				}
 				catch (Exception ex)
 				{
+					Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Load Settings From File");
+					return;
 				}
 
 				Interaction.MsgBox("Completed Loading Settings from File", MsgBoxStyle.OkOnly, "Load Settings From File");
@@ -336,6 +338,7 @@ namespace Altadex
 			}
 			catch (Exception ex)
 			{
+				Interaction.MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Append Settings To File");
 			}
 
 			SaveSettings.OverwritePrompt = true;
@@ -701,14 +704,14 @@ namespace Altadex
 			RetString = SendToPort(CommandString, PortTag, 1);
 
 			// A reply containing "OK" followed by CR LF counts as success. Any other reply is
-			// reduced to its first 14 characters and shown after "Serial Port".
+			// reduced to its first 14 characters at most and shown after "Serial Port".
 			if (RetString.Contains("OK\r\n"))
 			{
 				ResponseBox.Text = RetString + "   ";
 			}
 			else
 			{
-				ResponseBox.Text = "Serial Port " + RetString.Substring(0, 14) + "   ";
+				ResponseBox.Text = "Serial Port " + Strings.Left(RetString, 14) + "   ";
 			}
 
 		}
@@ -804,8 +807,9 @@ namespace Altadex
 			RetString = SendToPort(CommandString, PortName, 2);
 
 			// Fields are read at fixed positions, so the reply has to keep the device's exact
-			// column layout. The "Fc" test keeps short or unrelated replies from being parsed.
-			if (RetString.Length > 25 & RetString.Contains("Fc"))
+			// column layout. The length test keeps replies too short for that layout, and the
+			// "Fc" test unrelated ones, from being parsed.
+			if (RetString.Length > (RetString.Contains("Q") ? 57 : 53) & RetString.Contains("Fc"))
 			{
 				ResponseBox.Text = RetString + "   ";                 // Response with calculated output fields
 

@@ -71,6 +71,7 @@ namespace Altadex
 						while (true)
 						{
 							ReturnedData = ReturnedData + ComPort.ReadExisting();
+							Thread.Sleep(10);
 							if (ReturnedData.Contains("OK\r\n") | (ReturnedData.Contains("Fc") & ReturnedData.EndsWith("\r\n")))
 							{
 								Thread.Sleep(100);
@@ -87,8 +88,11 @@ namespace Altadex
 						break;
 				}
 			}
-			catch
+			catch (System.Exception ex)
 			{
+				// A failed open, write or read replaces any partial reply, and "Timed" marks it
+				// as failed for the callers.
+				ReturnedData = "COM Timed Out (port error: " + ex.Message + ")";
 			}
 			finally
 			{
