@@ -50,12 +50,12 @@ Partial Class Form1
         Me.SaveToFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.LoadFromFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.AttenuationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set1AFrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set1BFrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set0AFrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set0BFrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AttenuationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set1AAttenuationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set1BAttenuationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set0AAttenuationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -63,15 +63,15 @@ Partial Class Form1
         Me.COMPortToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetGroup1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetGroup0ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.UtilityToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ClearToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ClearComputerDisplayToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ClearSettingsToFactoryDefaultsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SaveCurrentSettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CommandToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.QueryToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.QueryCurrent1940ASettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.QueryBackupSettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CommandToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.CommandToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SendACommandToGroup1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SendACommandToGroup0ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.QueryButton = New System.Windows.Forms.Button
@@ -414,7 +414,7 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.AttenuationToolStripMenuItem, Me.FrequencyToolStripMenuItem, Me.COMPortToolStripMenuItem, Me.UtilityToolStripMenuItem1, Me.SaveToolStripMenuItem, Me.CommandToolStripMenuItem, Me.CommandToolStripMenuItem1})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.FrequencyToolStripMenuItem, Me.AttenuationToolStripMenuItem, Me.COMPortToolStripMenuItem, Me.ClearToolStripMenuItem, Me.SaveToolStripMenuItem, Me.QueryToolStripMenuItem, Me.CommandToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(958, 24)
@@ -447,12 +447,12 @@ Partial Class Form1
         Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(154, 22)
         Me.ExitToolStripMenuItem.Text = "Exit"
         '
-        'AttenuationToolStripMenuItem
+        'FrequencyToolStripMenuItem
         '
-        Me.AttenuationToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Set1AFrequencyToolStripMenuItem, Me.Set1BFrequencyToolStripMenuItem, Me.Set0AFrequencyToolStripMenuItem, Me.Set0BFrequencyToolStripMenuItem})
-        Me.AttenuationToolStripMenuItem.Name = "AttenuationToolStripMenuItem"
-        Me.AttenuationToolStripMenuItem.Size = New System.Drawing.Size(70, 20)
-        Me.AttenuationToolStripMenuItem.Text = "Frequency"
+        Me.FrequencyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Set1AFrequencyToolStripMenuItem, Me.Set1BFrequencyToolStripMenuItem, Me.Set0AFrequencyToolStripMenuItem, Me.Set0BFrequencyToolStripMenuItem})
+        Me.FrequencyToolStripMenuItem.Name = "FrequencyToolStripMenuItem"
+        Me.FrequencyToolStripMenuItem.Size = New System.Drawing.Size(70, 20)
+        Me.FrequencyToolStripMenuItem.Text = "Frequency"
         '
         'Set1AFrequencyToolStripMenuItem
         '
@@ -478,12 +478,12 @@ Partial Class Form1
         Me.Set0BFrequencyToolStripMenuItem.Size = New System.Drawing.Size(171, 22)
         Me.Set0BFrequencyToolStripMenuItem.Text = "Set 0B Frequency"
         '
-        'FrequencyToolStripMenuItem
+        'AttenuationToolStripMenuItem
         '
-        Me.FrequencyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Set1AAttenuationToolStripMenuItem, Me.Set1BAttenuationToolStripMenuItem, Me.Set0AAttenuationToolStripMenuItem, Me.Set0BAttenuationToolStripMenuItem})
-        Me.FrequencyToolStripMenuItem.Name = "FrequencyToolStripMenuItem"
-        Me.FrequencyToolStripMenuItem.Size = New System.Drawing.Size(76, 20)
-        Me.FrequencyToolStripMenuItem.Text = "Attenuation"
+        Me.AttenuationToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Set1AAttenuationToolStripMenuItem, Me.Set1BAttenuationToolStripMenuItem, Me.Set0AAttenuationToolStripMenuItem, Me.Set0BAttenuationToolStripMenuItem})
+        Me.AttenuationToolStripMenuItem.Name = "AttenuationToolStripMenuItem"
+        Me.AttenuationToolStripMenuItem.Size = New System.Drawing.Size(76, 20)
+        Me.AttenuationToolStripMenuItem.Text = "Attenuation"
         '
         'Set1AAttenuationToolStripMenuItem
         '
@@ -528,12 +528,12 @@ Partial Class Form1
         Me.SetGroup0ToolStripMenuItem.Size = New System.Drawing.Size(234, 22)
         Me.SetGroup0ToolStripMenuItem.Text = " Set Group 0 COM Port Number"
         '
-        'UtilityToolStripMenuItem1
+        'ClearToolStripMenuItem
         '
-        Me.UtilityToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ClearComputerDisplayToolStripMenuItem, Me.ClearSettingsToFactoryDefaultsToolStripMenuItem})
-        Me.UtilityToolStripMenuItem1.Name = "UtilityToolStripMenuItem1"
-        Me.UtilityToolStripMenuItem1.Size = New System.Drawing.Size(44, 20)
-        Me.UtilityToolStripMenuItem1.Text = "Clear"
+        Me.ClearToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ClearComputerDisplayToolStripMenuItem, Me.ClearSettingsToFactoryDefaultsToolStripMenuItem})
+        Me.ClearToolStripMenuItem.Name = "ClearToolStripMenuItem"
+        Me.ClearToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
+        Me.ClearToolStripMenuItem.Text = "Clear"
         '
         'ClearComputerDisplayToolStripMenuItem
         '
@@ -560,12 +560,12 @@ Partial Class Form1
         Me.SaveCurrentSettingsToolStripMenuItem.Size = New System.Drawing.Size(248, 22)
         Me.SaveCurrentSettingsToolStripMenuItem.Text = "Save Current Settings to EEPROM"
         '
-        'CommandToolStripMenuItem
+        'QueryToolStripMenuItem
         '
-        Me.CommandToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.QueryCurrent1940ASettingsToolStripMenuItem, Me.QueryBackupSettingsToolStripMenuItem})
-        Me.CommandToolStripMenuItem.Name = "CommandToolStripMenuItem"
-        Me.CommandToolStripMenuItem.Size = New System.Drawing.Size(49, 20)
-        Me.CommandToolStripMenuItem.Text = "Query"
+        Me.QueryToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.QueryCurrent1940ASettingsToolStripMenuItem, Me.QueryBackupSettingsToolStripMenuItem})
+        Me.QueryToolStripMenuItem.Name = "QueryToolStripMenuItem"
+        Me.QueryToolStripMenuItem.Size = New System.Drawing.Size(49, 20)
+        Me.QueryToolStripMenuItem.Text = "Query"
         '
         'QueryCurrent1940ASettingsToolStripMenuItem
         '
@@ -579,12 +579,12 @@ Partial Class Form1
         Me.QueryBackupSettingsToolStripMenuItem.Size = New System.Drawing.Size(316, 22)
         Me.QueryBackupSettingsToolStripMenuItem.Text = "Display Backup Settings  (Non-Volatile EEPROM) "
         '
-        'CommandToolStripMenuItem1
+        'CommandToolStripMenuItem
         '
-        Me.CommandToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SendACommandToGroup1ToolStripMenuItem, Me.SendACommandToGroup0ToolStripMenuItem})
-        Me.CommandToolStripMenuItem1.Name = "CommandToolStripMenuItem1"
-        Me.CommandToolStripMenuItem1.Size = New System.Drawing.Size(66, 20)
-        Me.CommandToolStripMenuItem1.Text = "Command"
+        Me.CommandToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SendACommandToGroup1ToolStripMenuItem, Me.SendACommandToGroup0ToolStripMenuItem})
+        Me.CommandToolStripMenuItem.Name = "CommandToolStripMenuItem"
+        Me.CommandToolStripMenuItem.Size = New System.Drawing.Size(66, 20)
+        Me.CommandToolStripMenuItem.Text = "Command"
         '
         'SendACommandToGroup1ToolStripMenuItem
         '
@@ -740,8 +740,8 @@ Partial Class Form1
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveToFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FrequencyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AttenuationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FrequencyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents COMPortToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetGroup1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetGroup0ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -752,7 +752,7 @@ Partial Class Form1
     Friend WithEvents CmdLabel As System.Windows.Forms.Label
     Friend WithEvents RespLabel As System.Windows.Forms.Label
     Friend WithEvents InstLabel As System.Windows.Forms.Label
-    Friend WithEvents UtilityToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Set1BFrequencyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Set0AFrequencyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Set0BFrequencyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -768,10 +768,10 @@ Partial Class Form1
     Friend WithEvents ClearComputerDisplayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveCurrentSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CommandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QueryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents QueryCurrent1940ASettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents QueryBackupSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CommandToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CommandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SendACommandToGroup1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SendACommandToGroup0ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AppendSettingsToFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
