@@ -16,7 +16,6 @@ Public Class Form1
 
     Private Sub SetGroup1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetGroup1ToolStripMenuItem.Click
         Dim ComGp1Display As String
-        Dim ExceptionDetected As Exception
         ' InputBox returns an empty string on Cancel. CInt then throws and the Catch exits without
         ' a message, so Cancel is silent.
         ComGp1Display = InputBox("Enter an Integer Number between 1 and 999", "COM Port Number for Group 1")
@@ -33,7 +32,7 @@ Public Class Form1
                     Exit Sub
 
             End Select
-        Catch ExceptionDetected
+        Catch ExceptionDetected As Exception
             If ComGp1Display <> "" Then
                 MsgBox("Bad Entry. Only Integers can be entered. ")
                 Exit Sub
@@ -54,7 +53,6 @@ Public Class Form1
     ''' </summary>
     Private Sub SetGroup0ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetGroup0ToolStripMenuItem.Click
         Dim ComGp0Display As String
-        Dim ExceptionDetected As Exception
         ComGp0Display = InputBox("Enter an Integer Number between 1 and 999", "COM Port Number for Group 0")
 
         Try
@@ -68,7 +66,7 @@ Public Class Form1
                     Exit Sub
 
             End Select
-        Catch ExceptionDetected
+        Catch ExceptionDetected As Exception
             If ComGp0Display <> "" Then
                 MsgBox("Bad Entry. Only Integers can be entered. ")
                 Exit Sub
@@ -87,12 +85,12 @@ Public Class Form1
     ''' field or failed command stops the run.
     ''' </summary>
     Private Sub LoadFromFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadFromFileToolStripMenuItem.Click
-        Dim LS As Integer = 0
+        Dim LoadResult As System.Windows.Forms.DialogResult
         Dim SettingsFile As String
-        Dim Errordetected As Boolean
-        ' A ShowDialog result of 1 is DialogResult.OK. Any other result does nothing.
-        LS = LoadSettings.ShowDialog()
-        If LS = 1 Then
+        Dim LineSucceeded As Boolean
+        ' Any result other than OK does nothing.
+        LoadResult = LoadSettings.ShowDialog()
+        If LoadResult = DialogResult.OK Then
             Try
                 'Open the File
                 Using SR As System.IO.StreamReader = New System.IO.StreamReader(LoadSettings.FileName)
@@ -119,11 +117,10 @@ Public Class Form1
                             Exit Sub
                         End If
 
-                        ' Errordetected holds True when the line succeeded, and False stops the
-                        ' run.
-                        Errordetected = ScriptLineProcessor(SettingsFile)
+                        ' False stops the run.
+                        LineSucceeded = ScriptLineProcessor(SettingsFile)
 
-                        If Errordetected = False Then
+                        If LineSucceeded = False Then
                             MsgBox("Bad Command or Communication Error, Exiting Script File", , "1940 Script File")
                             Exit Do
 
@@ -149,7 +146,7 @@ Public Class Form1
     ''' chosen file. If either group has an empty field, nothing is written.
     ''' </summary>
     Private Sub SaveToFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToFileToolStripMenuItem.Click
-        Dim SV As Integer = 0
+        Dim SaveResult As System.Windows.Forms.DialogResult
         Dim SettingsFile As String = ""
         Dim WriteFlag As Boolean = True
         Dim Atten_0 As Integer
@@ -158,25 +155,25 @@ Public Class Form1
         Dim Freq_1 As Double
         Dim FileLine(8) As String
 
-        SV = SaveSettings.ShowDialog()
+        SaveResult = SaveSettings.ShowDialog()
 
-        If SV = 1 Then
+        If SaveResult = DialogResult.OK Then
             If VerifyScriptLine(Freq0A.Text, Freq0B.Text, Atten0A.Text, Atten0B.Text, 0) Then
 
                 Freq_0 = CDbl(Freq0A.Text)
                 ' "000.000000" gives a fixed 10-character field. With frequencies limited to 0.2
                 ' through 400 the integer part always fits in 3 digits, so 0.2 becomes
                 ' "000.200000".
-                FileLine(0) = (Freq_0).ToString("000.000000")
+                FileLine(0) = Freq_0.ToString("000.000000")
                 FileLine(1) = " "
                 Freq_1 = CDbl(Freq0B.Text)
-                FileLine(2) = (Freq_1).ToString("000.000000")
+                FileLine(2) = Freq_1.ToString("000.000000")
                 FileLine(3) = " "
                 Atten_0 = CInt(Atten0A.Text)
-                FileLine(4) = (Atten_0).ToString("00")
+                FileLine(4) = Atten_0.ToString("00")
                 FileLine(5) = " "
                 Atten_1 = CInt(Atten0B.Text)
-                FileLine(6) = (Atten_1).ToString("00")
+                FileLine(6) = Atten_1.ToString("00")
 
                 ' Group digit and a dwell of 0000, then CRLF. Without the line ending the line is
                 ' 34 characters, the length the loader expects.
@@ -188,22 +185,22 @@ Public Class Form1
             End If
         End If
 
-        If SV = 1 Then
+        If SaveResult = DialogResult.OK Then
             ' The group 1 line uses the FileLine slots shifted by one, but it produces the same
             ' layout as the group 0 line.
             If VerifyScriptLine(Freq1A.Text, Freq1B.Text, Atten1A.Text, Atten1B.Text, 1) Then
 
                 Freq_0 = CDbl(Freq1A.Text)
-                FileLine(1) = (Freq_0).ToString("000.000000")
+                FileLine(1) = Freq_0.ToString("000.000000")
                 FileLine(2) = " "
                 Freq_1 = CDbl(Freq1B.Text)
-                FileLine(3) = (Freq_1).ToString("000.000000")
+                FileLine(3) = Freq_1.ToString("000.000000")
                 FileLine(4) = " "
                 Atten_0 = CInt(Atten1A.Text)
-                FileLine(5) = (Atten_0).ToString("00")
+                FileLine(5) = Atten_0.ToString("00")
                 FileLine(6) = " "
                 Atten_1 = CInt(Atten1B.Text)
-                FileLine(7) = (Atten_1).ToString("00")
+                FileLine(7) = Atten_1.ToString("00")
 
                 FileLine(8) = " 1 0000" & vbCrLf
                 SettingsFile = String.Concat(SettingsFile, FileLine(1), FileLine(2), FileLine(3), FileLine(4), FileLine(5), FileLine(6), FileLine(7), FileLine(8))
@@ -214,7 +211,7 @@ Public Class Form1
 
         ' Both groups must pass VerifyScriptLine, so the file never ends up holding only one
         ' group.
-        If WriteFlag = True And SV = 1 Then
+        If WriteFlag = True And SaveResult = DialogResult.OK Then
             My.Computer.FileSystem.WriteAllText(SaveSettings.FileName, SettingsFile, False)
         End If
 
@@ -225,7 +222,7 @@ Public Class Form1
     ''' empty field is skipped while the other is still written.
     ''' </summary>
     Private Sub AppendSettingsToFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AppendSettingsToFileToolStripMenuItem.Click
-        Dim AP As Integer = 0
+        Dim AppendResult As System.Windows.Forms.DialogResult
         Dim SettingsFile As String = ""
 
         Dim Atten_0 As Integer
@@ -238,42 +235,42 @@ Public Class Form1
         ' The replace prompt is turned off for appending and turned back on at the end, so Save To
         ' File still asks.
         SaveSettings.OverwritePrompt = False
-        AP = SaveSettings.ShowDialog()
+        AppendResult = SaveSettings.ShowDialog()
 
-        If AP = 1 Then
+        If AppendResult = DialogResult.OK Then
             If VerifyScriptLine(Freq0A.Text, Freq0B.Text, Atten0A.Text, Atten0B.Text, 0) Then
 
                 Freq_0 = CDbl(Freq0A.Text)
-                FileLine(0) = (Freq_0).ToString("000.000000")
+                FileLine(0) = Freq_0.ToString("000.000000")
                 FileLine(1) = " "
                 Freq_1 = CDbl(Freq0B.Text)
-                FileLine(2) = (Freq_1).ToString("000.000000")
+                FileLine(2) = Freq_1.ToString("000.000000")
                 FileLine(3) = " "
                 Atten_0 = CInt(Atten0A.Text)
-                FileLine(4) = (Atten_0).ToString("00")
+                FileLine(4) = Atten_0.ToString("00")
                 FileLine(5) = " "
                 Atten_1 = CInt(Atten0B.Text)
-                FileLine(6) = (Atten_1).ToString("00")
+                FileLine(6) = Atten_1.ToString("00")
 
                 FileLine(7) = " 0 0000" & vbCrLf
                 SettingsFile = String.Concat(FileLine(0), FileLine(1), FileLine(2), FileLine(3), FileLine(4), FileLine(5), FileLine(6), FileLine(7))
             End If
         End If
 
-        If AP = 1 Then
+        If AppendResult = DialogResult.OK Then
             If VerifyScriptLine(Freq1A.Text, Freq1B.Text, Atten1A.Text, Atten1B.Text, 1) Then
 
                 Freq_0 = CDbl(Freq1A.Text)
-                FileLine(1) = (Freq_0).ToString("000.000000")
+                FileLine(1) = Freq_0.ToString("000.000000")
                 FileLine(2) = " "
                 Freq_1 = CDbl(Freq1B.Text)
-                FileLine(3) = (Freq_1).ToString("000.000000")
+                FileLine(3) = Freq_1.ToString("000.000000")
                 FileLine(4) = " "
                 Atten_0 = CInt(Atten1A.Text)
-                FileLine(5) = (Atten_0).ToString("00")
+                FileLine(5) = Atten_0.ToString("00")
                 FileLine(6) = " "
                 Atten_1 = CInt(Atten1B.Text)
-                FileLine(7) = (Atten_1).ToString("00")
+                FileLine(7) = Atten_1.ToString("00")
 
                 FileLine(8) = " 1 0000" & vbCrLf
                 SettingsFile = String.Concat(SettingsFile, FileLine(1), FileLine(2), FileLine(3), FileLine(4), FileLine(5), FileLine(6), FileLine(7), FileLine(8))
@@ -640,7 +637,6 @@ Public Class Form1
     ''' non-numbers show a message, and callers rely on messages being shown here.
     ''' </summary>
     Public Function VerifyFreq(ByVal Freq As String) As Boolean
-        Dim ExceptionDetected As Exception
         Try
             Dim FreqDblpt As Double = CDbl(Freq)
 
@@ -658,7 +654,7 @@ Public Class Form1
 
             End Select
 
-        Catch ExceptionDetected
+        Catch ExceptionDetected As Exception
             If Freq <> "" Then
                 MsgBox("Bad Frequency Entry. Do not enter measurement units like MHz. Only numbers can be entered. ")
                 Return False
@@ -675,7 +671,6 @@ Public Class Form1
     ''' </summary>
     Public Function VerifyAttenuation(ByVal Atten As String) As Boolean
         Dim Attenint As Integer
-        Dim ExceptionDetected As Exception
         Try
             Attenint = CInt(Atten)
             Select Case Attenint
@@ -691,7 +686,7 @@ Public Class Form1
                     Return False
             End Select
 
-        Catch ExceptionDetected
+        Catch ExceptionDetected As Exception
             If Atten <> "" Then
                 MsgBox("Bad Attenuation Entry. Do not enter measurement units like dBm. Only the number 0, 10, 20, 30, 40, 50 or 60 can be entered. ")
                 Return False
@@ -782,7 +777,6 @@ Public Class Form1
         Dim PortName As String
         Dim DwellStr As String
         Dim Dwell As Integer
-        Dim ExceptionDetected As Exception
 
         Dim Freq As String = line.Substring(0, 10)
         Dim checkflag As Boolean
@@ -837,7 +831,7 @@ Public Class Form1
             ' A 4-character field such as "-001" parses to -1, which the range check below
             ' rejects.
             Dwell = CInt(DwellStr)
-        Catch ExceptionDetected
+        Catch ExceptionDetected As Exception
             MsgBox("Bad Dwell Number, must be between 0000 and 9999 seconds", , "Script File Error")
             Return False
         End Try
