@@ -22,7 +22,7 @@ Partial Class Form1
         Me.Phase2Hex = New System.Windows.Forms.TextBox
         Me.GroupBox3 = New System.Windows.Forms.GroupBox
         Me.LVCMOSFreq = New System.Windows.Forms.TextBox
-        Me.Amplitude3 = New System.Windows.Forms.Label
+        Me.LVCMOSFreqLabel = New System.Windows.Forms.Label
         Me.Divide = New System.Windows.Forms.TextBox
         Me.Prescale = New System.Windows.Forms.TextBox
         Me.Label2 = New System.Windows.Forms.Label
@@ -63,12 +63,12 @@ Partial Class Form1
         Me.SetWaitTimeForToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AppendSettingsToFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.AttenuationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set2FrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetPrescaleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetDividerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set0FrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PhaseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetPhase2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetPhase3ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetPhase1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -89,7 +89,7 @@ Partial Class Form1
         Me.SetGroup1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetGroup0ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ViewAvailableCOMPortsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.UtilityToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ClearToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ClearSettingsToFactoryDefaultsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ClearComputerDisplayToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ClearExternalClockFrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -101,10 +101,10 @@ Partial Class Form1
         Me.SetTo10MHzReferenceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetToExternalClockToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EnterExternalClockFrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CommandToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.QueryToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.QueryCurrent1940ASettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.QueryBackupSettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CommandToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.CommandToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SendACommandToGroup1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SendACommandToGroup0ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DisplayCurrentSettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -125,7 +125,7 @@ Partial Class Form1
         Me.KpLabel = New System.Windows.Forms.Label
         Me.ExternalClockFrequency = New System.Windows.Forms.TextBox
         Me.ExternalClockFrequencyLabel = New System.Windows.Forms.Label
-        Me.ReferenceLable = New System.Windows.Forms.Label
+        Me.ReferenceLabel = New System.Windows.Forms.Label
         Me.Reference = New System.Windows.Forms.TextBox
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.Panel2 = New System.Windows.Forms.Panel
@@ -303,7 +303,7 @@ Partial Class Form1
         'GroupBox3
         '
         Me.GroupBox3.Controls.Add(Me.LVCMOSFreq)
-        Me.GroupBox3.Controls.Add(Me.Amplitude3)
+        Me.GroupBox3.Controls.Add(Me.LVCMOSFreqLabel)
         Me.GroupBox3.Controls.Add(Me.Divide)
         Me.GroupBox3.Controls.Add(Me.Prescale)
         Me.GroupBox3.Controls.Add(Me.Label2)
@@ -330,15 +330,15 @@ Partial Class Form1
         Me.LVCMOSFreq.TabStop = False
         Me.LVCMOSFreq.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'Amplitude3
+        'LVCMOSFreqLabel
         '
-        Me.Amplitude3.AutoSize = True
-        Me.Amplitude3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Amplitude3.Location = New System.Drawing.Point(50, 30)
-        Me.Amplitude3.Name = "Amplitude3"
-        Me.Amplitude3.Size = New System.Drawing.Size(116, 15)
-        Me.Amplitude3.TabIndex = 4
-        Me.Amplitude3.Text = "Frequency (MHz)"
+        Me.LVCMOSFreqLabel.AutoSize = True
+        Me.LVCMOSFreqLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LVCMOSFreqLabel.Location = New System.Drawing.Point(50, 30)
+        Me.LVCMOSFreqLabel.Name = "LVCMOSFreqLabel"
+        Me.LVCMOSFreqLabel.Size = New System.Drawing.Size(116, 15)
+        Me.LVCMOSFreqLabel.TabIndex = 4
+        Me.LVCMOSFreqLabel.Text = "Frequency (MHz)"
         '
         'Divide
         '
@@ -726,7 +726,7 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.AttenuationToolStripMenuItem, Me.FrequencyToolStripMenuItem, Me.AmplitudeToolStripMenuItem, Me.LVCMOSOutputToolStripMenuItem, Me.PrescaleToolStripMenuItem, Me.DividerToolStripMenuItem, Me.COMPortToolStripMenuItem, Me.UtilityToolStripMenuItem1, Me.SaveToolStripMenuItem, Me.ClockToolStripMenuItem, Me.CommandToolStripMenuItem, Me.CommandToolStripMenuItem1, Me.LVCMOSToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.FrequencyToolStripMenuItem, Me.PhaseToolStripMenuItem, Me.AmplitudeToolStripMenuItem, Me.LVCMOSOutputToolStripMenuItem, Me.PrescaleToolStripMenuItem, Me.DividerToolStripMenuItem, Me.COMPortToolStripMenuItem, Me.ClearToolStripMenuItem, Me.SaveToolStripMenuItem, Me.ClockToolStripMenuItem, Me.QueryToolStripMenuItem, Me.CommandToolStripMenuItem, Me.LVCMOSToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1142, 24)
@@ -779,12 +779,12 @@ Partial Class Form1
         Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(273, 22)
         Me.ExitToolStripMenuItem.Text = "Exit"
         '
-        'AttenuationToolStripMenuItem
+        'FrequencyToolStripMenuItem
         '
-        Me.AttenuationToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Set2FrequencyToolStripMenuItem, Me.SetPrescaleToolStripMenuItem, Me.SetDividerToolStripMenuItem, Me.Set0FrequencyToolStripMenuItem})
-        Me.AttenuationToolStripMenuItem.Name = "AttenuationToolStripMenuItem"
-        Me.AttenuationToolStripMenuItem.Size = New System.Drawing.Size(70, 20)
-        Me.AttenuationToolStripMenuItem.Text = "Frequency"
+        Me.FrequencyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Set2FrequencyToolStripMenuItem, Me.SetPrescaleToolStripMenuItem, Me.SetDividerToolStripMenuItem, Me.Set0FrequencyToolStripMenuItem})
+        Me.FrequencyToolStripMenuItem.Name = "FrequencyToolStripMenuItem"
+        Me.FrequencyToolStripMenuItem.Size = New System.Drawing.Size(70, 20)
+        Me.FrequencyToolStripMenuItem.Text = "Frequency"
         '
         'Set2FrequencyToolStripMenuItem
         '
@@ -813,12 +813,12 @@ Partial Class Form1
         Me.Set0FrequencyToolStripMenuItem.Text = "Set Output 0 Frequency"
         Me.Set0FrequencyToolStripMenuItem.Visible = False
         '
-        'FrequencyToolStripMenuItem
+        'PhaseToolStripMenuItem
         '
-        Me.FrequencyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetPhase2ToolStripMenuItem, Me.SetPhase3ToolStripMenuItem, Me.SetPhase1ToolStripMenuItem, Me.SetPhase0ToolStripMenuItem})
-        Me.FrequencyToolStripMenuItem.Name = "FrequencyToolStripMenuItem"
-        Me.FrequencyToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
-        Me.FrequencyToolStripMenuItem.Text = "Phase"
+        Me.PhaseToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetPhase2ToolStripMenuItem, Me.SetPhase3ToolStripMenuItem, Me.SetPhase1ToolStripMenuItem, Me.SetPhase0ToolStripMenuItem})
+        Me.PhaseToolStripMenuItem.Name = "PhaseToolStripMenuItem"
+        Me.PhaseToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
+        Me.PhaseToolStripMenuItem.Text = "Phase"
         '
         'SetPhase2ToolStripMenuItem
         '
@@ -952,12 +952,12 @@ Partial Class Form1
         Me.ViewAvailableCOMPortsToolStripMenuItem.Size = New System.Drawing.Size(234, 22)
         Me.ViewAvailableCOMPortsToolStripMenuItem.Text = "View Available COM Ports"
         '
-        'UtilityToolStripMenuItem1
+        'ClearToolStripMenuItem
         '
-        Me.UtilityToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ClearSettingsToFactoryDefaultsToolStripMenuItem, Me.ClearComputerDisplayToolStripMenuItem, Me.ClearExternalClockFrequencyToolStripMenuItem})
-        Me.UtilityToolStripMenuItem1.Name = "UtilityToolStripMenuItem1"
-        Me.UtilityToolStripMenuItem1.Size = New System.Drawing.Size(44, 20)
-        Me.UtilityToolStripMenuItem1.Text = "Clear"
+        Me.ClearToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ClearSettingsToFactoryDefaultsToolStripMenuItem, Me.ClearComputerDisplayToolStripMenuItem, Me.ClearExternalClockFrequencyToolStripMenuItem})
+        Me.ClearToolStripMenuItem.Name = "ClearToolStripMenuItem"
+        Me.ClearToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
+        Me.ClearToolStripMenuItem.Text = "Clear"
         '
         'ClearSettingsToFactoryDefaultsToolStripMenuItem
         '
@@ -1027,13 +1027,13 @@ Partial Class Form1
         Me.EnterExternalClockFrequencyToolStripMenuItem.Size = New System.Drawing.Size(322, 22)
         Me.EnterExternalClockFrequencyToolStripMenuItem.Text = "Enter External Clock Frequency"
         '
-        'CommandToolStripMenuItem
+        'QueryToolStripMenuItem
         '
-        Me.CommandToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.QueryCurrent1940ASettingsToolStripMenuItem, Me.QueryBackupSettingsToolStripMenuItem})
-        Me.CommandToolStripMenuItem.Name = "CommandToolStripMenuItem"
-        Me.CommandToolStripMenuItem.Size = New System.Drawing.Size(49, 20)
-        Me.CommandToolStripMenuItem.Text = "Query"
-        Me.CommandToolStripMenuItem.Visible = False
+        Me.QueryToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.QueryCurrent1940ASettingsToolStripMenuItem, Me.QueryBackupSettingsToolStripMenuItem})
+        Me.QueryToolStripMenuItem.Name = "QueryToolStripMenuItem"
+        Me.QueryToolStripMenuItem.Size = New System.Drawing.Size(49, 20)
+        Me.QueryToolStripMenuItem.Text = "Query"
+        Me.QueryToolStripMenuItem.Visible = False
         '
         'QueryCurrent1940ASettingsToolStripMenuItem
         '
@@ -1049,12 +1049,12 @@ Partial Class Form1
         Me.QueryBackupSettingsToolStripMenuItem.Text = "Display Backup Settings  (Non-Volatile EEPROM) "
         Me.QueryBackupSettingsToolStripMenuItem.Visible = False
         '
-        'CommandToolStripMenuItem1
+        'CommandToolStripMenuItem
         '
-        Me.CommandToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SendACommandToGroup1ToolStripMenuItem, Me.SendACommandToGroup0ToolStripMenuItem, Me.DisplayCurrentSettingsToolStripMenuItem})
-        Me.CommandToolStripMenuItem1.Name = "CommandToolStripMenuItem1"
-        Me.CommandToolStripMenuItem1.Size = New System.Drawing.Size(66, 20)
-        Me.CommandToolStripMenuItem1.Text = "Command"
+        Me.CommandToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SendACommandToGroup1ToolStripMenuItem, Me.SendACommandToGroup0ToolStripMenuItem, Me.DisplayCurrentSettingsToolStripMenuItem})
+        Me.CommandToolStripMenuItem.Name = "CommandToolStripMenuItem"
+        Me.CommandToolStripMenuItem.Size = New System.Drawing.Size(66, 20)
+        Me.CommandToolStripMenuItem.Text = "Command"
         '
         'SendACommandToGroup1ToolStripMenuItem
         '
@@ -1233,14 +1233,14 @@ Partial Class Form1
         Me.ExternalClockFrequencyLabel.TabIndex = 15
         Me.ExternalClockFrequencyLabel.Text = "External Clock Frequency in MHz"
         '
-        'ReferenceLable
+        'ReferenceLabel
         '
-        Me.ReferenceLable.AutoSize = True
-        Me.ReferenceLable.Location = New System.Drawing.Point(174, 384)
-        Me.ReferenceLable.Name = "ReferenceLable"
-        Me.ReferenceLable.Size = New System.Drawing.Size(96, 13)
-        Me.ReferenceLable.TabIndex = 16
-        Me.ReferenceLable.Text = "Lock to Reference"
+        Me.ReferenceLabel.AutoSize = True
+        Me.ReferenceLabel.Location = New System.Drawing.Point(174, 384)
+        Me.ReferenceLabel.Name = "ReferenceLabel"
+        Me.ReferenceLabel.Size = New System.Drawing.Size(96, 13)
+        Me.ReferenceLabel.TabIndex = 16
+        Me.ReferenceLabel.Text = "Lock to Reference"
         '
         'Reference
         '
@@ -1285,7 +1285,7 @@ Partial Class Form1
         Me.Controls.Add(Me.Phase2Hex)
         Me.Controls.Add(Me.Freq3Hex)
         Me.Controls.Add(Me.Amp2Hex)
-        Me.Controls.Add(Me.ReferenceLable)
+        Me.Controls.Add(Me.ReferenceLabel)
         Me.Controls.Add(Me.Phase3Hex)
         Me.Controls.Add(Me.Amp3Hex)
         Me.Controls.Add(Me.ExternalClockFrequencyLabel)

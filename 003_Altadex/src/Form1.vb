@@ -5,7 +5,7 @@ Partial Public Class Form1
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
     Friend WithEvents QueryBackupSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CommandToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CommandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SendACommandToGroup1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SendACommandToGroup0ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AppendSettingsToFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -16,7 +16,7 @@ Partial Public Class Form1
     Friend WithEvents SetOutput0AmplitudeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetGroup0ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Amplitude2 As System.Windows.Forms.Label
-    Friend WithEvents Amplitude3 As System.Windows.Forms.Label
+    Friend WithEvents LVCMOSFreqLabel As System.Windows.Forms.Label
     Friend WithEvents Amplitude0 As System.Windows.Forms.Label
     Friend WithEvents Amplitude1 As System.Windows.Forms.Label
     Friend WithEvents Amp2 As System.Windows.Forms.TextBox
@@ -60,7 +60,7 @@ Partial Public Class Form1
     Friend WithEvents LoadFromFileToRAMTableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewAvailableCOMPortsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DisplayCurrentSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ReferenceLable As System.Windows.Forms.Label
+    Friend WithEvents ReferenceLabel As System.Windows.Forms.Label
     Friend WithEvents Reference As System.Windows.Forms.TextBox
     Friend WithEvents PrescaleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetPrescalerValueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

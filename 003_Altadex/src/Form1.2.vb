@@ -1,6 +1,0 @@
-Imports System.IO.Ports
-Imports System.Math
-Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
-End Class
