@@ -20,12 +20,12 @@ Partial Public Class Form1
     End Sub
 
     Private Sub SetGroup1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetGroup1ToolStripMenuItem.Click
-        Dim S As String 'String
-        S = InputBox("Enter an Integer Number between 1 and 999", "COM Port Number")
+        Dim PortEntry As String
+        PortEntry = InputBox("Enter an Integer Number between 1 and 999", "COM Port Number")
         Try
             ' Converting an empty or non-numeric string throws InvalidCastException, and a number
             ' too large for an Integer OverflowException, which the Catch below handles.
-            ComGp1Variable = CType(S, Integer)
+            ComGp1Variable = CType(PortEntry, Integer)
             Select Case ComGp1Variable
                 Case Is > 999
                     MsgBox("Port Number too Large", MsgBoxStyle.OkOnly, "COM Port Number")
@@ -37,7 +37,7 @@ Partial Public Class Form1
         Catch ex As Exception ' I think InvalidCastException is the error that occurs when you try to convert a string to a number value
             ' InputBox returns "" on Cancel, so cancelling leaves the port unchanged without a
             ' message.
-            If S = "" Then
+            If PortEntry = "" Then
                 Exit Sub
             End If
             MsgBox("Bad Entry. Only Integers can be entered. ", MsgBoxStyle.OkOnly, "COM Port Number")
@@ -51,11 +51,11 @@ Partial Public Class Form1
     End Sub
     
     Private Sub SetGroup0ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetGroup0ToolStripMenuItem.Click
-        Dim S As String
-        S = InputBox("Enter an Integer Number between 1 and 999", "COM Port Number for Group 1")
+        Dim PortEntry As String
+        PortEntry = InputBox("Enter an Integer Number between 1 and 999", "COM Port Number for Group 1")
 
         Try
-            ComGp0Variable = CType(S, Integer)
+            ComGp0Variable = CType(PortEntry, Integer)
             Select Case ComGp0Variable
                 Case Is > 999
                     MsgBox("Port Number too Large")
@@ -65,7 +65,7 @@ Partial Public Class Form1
                     Exit Sub
             End Select
         Catch ex As Exception ' I think InvalidCastException is the error that occurs when you try to convert a string to a number value
-            If S = "" Then
+            If PortEntry = "" Then
                 Exit Sub
             End If
             MsgBox("Bad Entry. Only Integers can be entered. ")
@@ -77,10 +77,9 @@ Partial Public Class Form1
     End Sub
  
     Private Sub LoadFromFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadFromFileToolStripMenuItem.Click
-        Dim Result As Integer = 0
-        Result = CType(LoadSettings.ShowDialog(), Integer)
-        ' 1 is DialogResult.OK. Cancel or closing the dialog loads nothing.
-        If Result = 1 Then
+        Dim Result As System.Windows.Forms.DialogResult = LoadSettings.ShowDialog()
+        ' Cancel or closing the dialog loads nothing.
+        If Result = DialogResult.OK Then
             Try
                 Dim Line As String
                 Dim LineCount As Long = 1
@@ -95,23 +94,19 @@ Partial Public Class Form1
                         End If
 
                         If Not VerifyScriptFile(Line) Then
-                            Dim Res As Integer = 0
-                            Res = CType(MsgBox("Error in line " & CStr(LineCount) & ". Check for spaces and extra tabs. Click Yes to continue reading file, No to stop.", MsgBoxStyle.YesNo, "425A Load from File"), Integer)
-                            ' 7 is MsgBoxResult.No. Yes keeps reading without processing this
-                            ' line.
-                            If Res = 7 Then 'If No then exit while loop
+                            Dim Answer As MsgBoxResult = MsgBox("Error in line " & CStr(LineCount) & ". Check for spaces and extra tabs. Click Yes to continue reading file, No to stop.", MsgBoxStyle.YesNo, "425A Load from File")
+                            ' Yes keeps reading without processing this line.
+                            If Answer = MsgBoxResult.No Then 'If No then exit while loop
                                 Exit While
                             End If 'else continue loop
                         Else 'verify file returns true, file is good.
                             Dim LineProcess As Boolean = ScriptLineProcessor(Line, LineCount) 'since file is good try to process the line
                             If LineProcess = False Then
-                                Dim Line0 As Integer = 0
-                                Line0 = CType(MsgBox("Bad Script File or Script Command in line " & CStr(LineCount) & " or Communication Error." _
+                                Dim Answer As MsgBoxResult = MsgBox("Bad Script File or Script Command in line " & CStr(LineCount) & " or Communication Error." _
                                                      & vbCrLf & vbCrLf & "Click YES to skip this line but continue reading file" _
                                                      & vbCrLf & vbCrLf & "Click NO to stop reading file.", _
-                                                    MsgBoxStyle.YesNo, "425 Script File"), Integer)
-                                ' 7 is MsgBoxResult.No.
-                                If Line0 = 7 Then 'if no then exit while loop
+                                                    MsgBoxStyle.YesNo, "425 Script File")
+                                If Answer = MsgBoxResult.No Then 'if no then exit while loop
                                     Exit While
                                 End If
                             End If
@@ -142,13 +137,11 @@ Partial Public Class Form1
         Try
             'Note DialogResult gets set for the button with the focus when enter is pressed or a button is pressed.  
             'Hopefully, it is set by now 
-            Dim SaveResult As Integer = 0
-            SaveResult = CType(SaveSettings.ShowDialog(), Integer)
-            ' 2 is DialogResult.Cancel. Any other result goes on to write.
-            If SaveResult = 2 Then
+            Dim SaveResult As System.Windows.Forms.DialogResult = SaveSettings.ShowDialog()
+            ' Any result other than Cancel goes on to write.
+            If SaveResult = DialogResult.Cancel Then
                 Exit Sub
             End If
-            Dim OK2Write As Boolean = True
             Dim SaveString As String = ""
             'At this point get current data from Controls
             Dim TempNumber As Double = CDbl(gFrequency)
@@ -157,11 +150,9 @@ Partial Public Class Form1
             SaveString = gFrequency & vbTab & gPhase & vbTab & gAmplitude _
                 & vbTab & gPrescale & vbTab & gDivide & vbTab & WaitStorage _
                 & vbCrLf
-            If OK2Write Then
-                ' The third argument True appends, so each save adds one line and leaves the
-                ' earlier lines in place.
-                My.Computer.FileSystem.WriteAllText(SaveSettings.FileName, SaveString, True)
-            End If
+            ' The third argument True appends, so each save adds one line and leaves the earlier
+            ' lines in place.
+            My.Computer.FileSystem.WriteAllText(SaveSettings.FileName, SaveString, True)
         Catch
             MsgBox("Save to File Error")
         End Try
@@ -174,21 +165,17 @@ Partial Public Class Form1
         Try
             'Note DialogResult gets set for the button with the focus when enter is pressed or a button is pressed.  
             'Hopefully, it is set by now 
-            Dim SaveResult As Integer = 0
-            SaveResult = CType(SaveSettings.ShowDialog(), Integer)
-            If SaveResult = 2 Then
+            Dim SaveResult As System.Windows.Forms.DialogResult = SaveSettings.ShowDialog()
+            If SaveResult = DialogResult.Cancel Then
                 Exit Sub
             End If
-            Dim OK2Write As Boolean = True
             Dim SaveString As String = ""
             'At this point get current data from Controls
             Dim TempNumber As Double = CDbl(gFrequency)
             SaveString = gFrequency & vbTab & gPhase & vbTab & gAmplitude _
                 & vbTab & gPrescale & vbTab & gDivide _
                 & vbTab & "2" & vbCrLf 'This is the wait command
-            If OK2Write Then
-                My.Computer.FileSystem.WriteAllText(SaveSettings.FileName, SaveString, True)
-            End If
+            My.Computer.FileSystem.WriteAllText(SaveSettings.FileName, SaveString, True)
         Catch
             MsgBox("Save to File Error")
         End Try
@@ -201,34 +188,32 @@ Partial Public Class Form1
     End Sub
 
     Private Sub SetPrescaleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetPrescaleToolStripMenuItem.Click
-        Dim V As String = InputBox("1 = Disable, 2 = Enable" & vbCrLf _
+        Dim PrescaleEntry As String = InputBox("1 = Disable, 2 = Enable" & vbCrLf _
                                               & vbCrLf _
                                                 & "Enable will cause the Sine Frequency to be divided by 2 when generating the LVCMOS Output.", _
                                               "Disable or Enable Prescale.")
-        Dim PrescaleOK As Boolean = VerifyPrescale(V)
+        Dim PrescaleOK As Boolean = VerifyPrescale(PrescaleEntry)
         If Not PrescaleOK Then
             Exit Sub
         End If
 
         ' VerifyPrescale has already passed the value. Only 1 and 2 send a command, and anything
         ' else falls through to the message at the end.
-        If CType(V, Integer) = 1 Then
-            V = "D"
+        If CType(PrescaleEntry, Integer) = 1 Then
             ' Sends "PR D" to disable or "PR E" to enable.
-            V = "PR " & V & vbCrLf
+            PrescaleEntry = "PR D" & vbCrLf
             Dim COM As String = "COM" & ComGp1.Text
-            CommandBox.Text = V
-            ResponseBox.Text = SendToPort(V, COM, 1)
+            CommandBox.Text = PrescaleEntry
+            ResponseBox.Text = SendToPort(PrescaleEntry, COM, 1)
             ClearDisplayBottom()
             Exit Sub
         End If
 
-        If CType(V, Integer) = 2 Then
-            V = "E"
-            V = "PR " & V & vbCrLf
+        If CType(PrescaleEntry, Integer) = 2 Then
+            PrescaleEntry = "PR E" & vbCrLf
             Dim COM As String = "COM" & ComGp1.Text
-            CommandBox.Text = V
-            ResponseBox.Text = SendToPort(V, COM, 1)
+            CommandBox.Text = PrescaleEntry
+            ResponseBox.Text = SendToPort(PrescaleEntry, COM, 1)
             ClearDisplayBottom()
             Exit Sub
         End If
@@ -240,8 +225,8 @@ Partial Public Class Form1
         If gClockText = "Internal" Then
             Dim FreqX As String
             FreqX = InputBox("Enter Frequency in MHz.", "Frequency")
-            Dim VerifyFrequency As Boolean = VerifyFreq(FreqX)
-            If Not VerifyFrequency Then
+            Dim FrequencyOK As Boolean = VerifyFreq(FreqX)
+            If Not FrequencyOK Then
                 Exit Sub
             End If
             ''''Added for 10 Mhz reference logic
@@ -275,8 +260,8 @@ Partial Public Class Form1
             End If
             Dim FreqX As String
             FreqX = InputBox("Enter Frequency in MHz.", "Frequency")
-            Dim VerifyFrequency2 As Boolean = VerifyFreq(FreqX)
-            If Not VerifyFrequency2 Then
+            Dim FrequencyOK As Boolean = VerifyFreq(FreqX)
+            If Not FrequencyOK Then
                 Exit Sub
             End If
             Dim FreqQ As Double  'Double PreCision Frequency
@@ -312,8 +297,8 @@ Partial Public Class Form1
     Private Sub SetFrequency0ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set0FrequencyToolStripMenuItem.Click
         Dim FreqX As String
         FreqX = InputBox("Enter Frequency in MHz. This menu selection assumes your are using the internal clock", "Frequency for Output 0")
-        Dim VerifyFrequency3 As Boolean = VerifyFreq(FreqX)
-        If Not VerifyFrequency3 Then
+        Dim FrequencyOK As Boolean = VerifyFreq(FreqX)
+        If Not FrequencyOK Then
             Exit Sub
         End If
         ' Sends the typed value unchanged, with no reference or external clock scaling.
@@ -327,8 +312,8 @@ Partial Public Class Form1
         Dim PhaseX As String
         ' Phase is N*360/16384 degrees, so 4096 is 90 degrees and 16383 is just under 360.
         PhaseX = InputBox("Enter an Integer number between 0 to 16383. Phase is N*360/16384 where N is the value you entered", "Phase for Output 3")
-        Dim VerifyFrequency4 As Boolean = VerifyPhase(PhaseX)
-        If Not VerifyFrequency4 Then
+        Dim PhaseOK As Boolean = VerifyPhase(PhaseX)
+        If Not PhaseOK Then
             Exit Sub
         End If
         'Note the reentry of the Response into the command box is here because the response will not be echoed from the programmed board.
@@ -340,8 +325,8 @@ Partial Public Class Form1
     Private Sub SetPhase2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetPhase2ToolStripMenuItem.Click
         Dim PhaseX As String
         PhaseX = InputBox("Enter an Integer number between 0 to 16383. Phase is N*360/16384 where N is the value you entered", "Phase for Output 2")
-        Dim VerifyFrequency4 As Boolean = VerifyPhase(PhaseX)
-        If Not VerifyFrequency4 Then
+        Dim PhaseOK As Boolean = VerifyPhase(PhaseX)
+        If Not PhaseOK Then
             Exit Sub
         End If
         'Note the reentry of the Response into the command box is here because the response will not be echoed from the programmed board.
@@ -354,8 +339,8 @@ Partial Public Class Form1
     Private Sub SetPhase1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetPhase1ToolStripMenuItem.Click
         Dim PhaseX As String
         PhaseX = InputBox("Enter an Integer number between 0 to 16383. Phase is N*360/16384 where N is the value you entered", "Phase for Output 1")
-        Dim VerifyFrequency4 As Boolean = VerifyPhase(PhaseX)
-        If Not VerifyFrequency4 Then
+        Dim PhaseOK As Boolean = VerifyPhase(PhaseX)
+        If Not PhaseOK Then
             Exit Sub
         End If
         'Note the reentry of the Response into the command box is here because the response will not be echoed from the programmed board.
@@ -371,8 +356,8 @@ Partial Public Class Form1
         ' Degrees are converted before VerifyPhase, so the check runs on the converted value, not
         ' on the degrees typed.
         PhaseX = DegreesToBits(PhaseX)
-        Dim VerifyFrequency4 As Boolean = VerifyPhase(PhaseX)
-        If Not VerifyFrequency4 Then
+        Dim PhaseOK As Boolean = VerifyPhase(PhaseX)
+        If Not PhaseOK Then
             Exit Sub
         End If
         'Note the reentry of the Response into the command box is here because the response will not be echoed from the programmed board.
@@ -386,8 +371,8 @@ Partial Public Class Form1
     Private Sub SetAmplitude3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetOutput3AmplitudeToolStripMenuItem.Click
         Dim AmplitudeX As String
         AmplitudeX = InputBox("Enter an Integer number between 0 and 1023. Amplitude is N/1023 where N is the value you entered", "Amplitude in Percent of Full Scale for Output 3")
-        Dim VerifyAmplitudeX As Boolean = VerifyAmplitude(AmplitudeX)
-        If Not VerifyAmplitudeX Then
+        Dim AmplitudeOK As Boolean = VerifyAmplitude(AmplitudeX)
+        If Not AmplitudeOK Then
             Exit Sub
         End If
         'Note the reentry of the Response into the command box is here because the response will not be echoed from the programmed board.
@@ -399,8 +384,8 @@ Partial Public Class Form1
     Private Sub SetAmplitude2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetOutput2AmplitudeToolStripMenuItem.Click
         Dim AmplitudeX As String
         AmplitudeX = InputBox("Enter an Integer number between 0 and 1023. Amplitude is N/1023 where N is the value you entered", "Amplitude in Percent of Full Scale for Output 2")
-        Dim VerifyAmplitudeX As Boolean = VerifyAmplitude(AmplitudeX)
-        If Not VerifyAmplitudeX Then
+        Dim AmplitudeOK As Boolean = VerifyAmplitude(AmplitudeX)
+        If Not AmplitudeOK Then
             Exit Sub
         End If
         'Note the reentry of the Response into the command box is here because the response will not be echoed from the programmed board.
@@ -413,8 +398,8 @@ Partial Public Class Form1
     Private Sub SetAmplitude1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetOutput1AmplitudeToolStripMenuItem.Click
         Dim AmplitudeX As String
         AmplitudeX = InputBox("Enter an Integer number between 0 and 1023. Amplitude is N/1023 where N is the value you entered", "Amplitude in Percent of Full Scale for Output 1")
-        Dim VerifyAmplitudeX As Boolean = VerifyAmplitude(AmplitudeX)
-        If Not VerifyAmplitudeX Then
+        Dim AmplitudeOK As Boolean = VerifyAmplitude(AmplitudeX)
+        If Not AmplitudeOK Then
             Exit Sub
         End If
         'Note the reentry of the Response into the command box is here because the response will not be echoed from the programmed board.
@@ -427,18 +412,18 @@ Partial Public Class Form1
     Private Sub SetAmplitude0ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetOutput0AmplitudeToolStripMenuItem.Click
         Dim AmplitudeX As String
         AmplitudeX = InputBox("Enter a number between 26.9 and 100.0 This is the amplitude in percent of full scale.   ", "Amplitude in Percent of Full Scale")
-        Dim VerifyAmplitudeX As Boolean = VerifyAmplitude(AmplitudeX)
-        If Not VerifyAmplitudeX Then
+        Dim AmplitudeOK As Boolean = VerifyAmplitude(AmplitudeX)
+        If Not AmplitudeOK Then
             Exit Sub
         End If
-        Dim AmplitudeXX As Double
+        Dim AmplitudeCode As Double
         ' Maps percent of full scale to the 0 to 1023 code: 100 gives (1.00625 - 0.27) *
         ' 1389.4736842105262 = 1023, and 26.9 gives about 0.95, which rounds to 1. VerifyAmplitude
         ' runs on the typed percent, not on this code.
-        AmplitudeXX = (((1.00625 * CDbl(AmplitudeX)) / 100) - 0.27) * 1389.4736842105262
+        AmplitudeCode = (((1.00625 * CDbl(AmplitudeX)) / 100) - 0.27) * 1389.4736842105262
         ' Math.Round defaults to round-half-to-even, so an exact .5 goes to the even neighbour.
-        AmplitudeXX = Round(AmplitudeXX)
-        AmplitudeX = (CType(AmplitudeXX, Integer)).ToString
+        AmplitudeCode = Round(AmplitudeCode)
+        AmplitudeX = CInt(AmplitudeCode).ToString
         'Note the reentry of the Response into the command box is here because the response will not be echoed from the programmed board.
         Dim AmplitudeCommand As String = "V0 " & AmplitudeX & vbCrLf
         Dim COM As String = "COM" & ComGp1.Text
@@ -452,10 +437,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ClearSettingsToFactoryDefaultsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearSettingsToFactoryDefaultsToolStripMenuItem.Click
-        Dim A As String = "CLR" & vbCrLf
-        CommandBox.Text = A
+        Dim Cmd As String = "CLR" & vbCrLf
+        CommandBox.Text = Cmd
         Dim COM As String = "COM" & ComGp1.Text
-        ResponseBox.Text = SendToPort(A, COM, 99)
+        ResponseBox.Text = SendToPort(Cmd, COM, 99)
         ClearDisplayBottom()
     End Sub
 

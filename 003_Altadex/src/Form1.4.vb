@@ -125,10 +125,10 @@ Partial Public Class Form1
     Function QueryProcessor(ByVal Cmd As String) As Boolean
 
         Dim Buf As String
-        Dim Buf1 As String
+        Dim ClockDigit As String
         Dim BufChecked As Boolean = True
         Dim AdjustBuf As Integer = 0
-        Dim Buf5 As String
+        Dim LvcmosDigit As String
         Dim Divider As Double = 1
         Dim PrescaleRate As Double = 1
         Dim Freq As Double = 1
@@ -160,8 +160,8 @@ Partial Public Class Form1
         End Select
 
         ' Parse the Clock Source, a hex digit: 8 + 2 reads as A
-        Buf1 = "&H" + Buf.Substring(40 - AdjustBuf, 1)
-        If ((CInt(Buf1) And 2) = 2) Then
+        ClockDigit = "&H" + Buf.Substring(40 - AdjustBuf, 1)
+        If ((CInt(ClockDigit) And 2) = 2) Then
             gClockText = "External"
         Else
             gClockText = "Internal"
@@ -169,14 +169,14 @@ Partial Public Class Form1
         ClockSource.Text = gClockText
 
         ' Parse the Reference Source set bit
-        If ((CInt(Buf1) And 8) = 8) Then
+        If ((CInt(ClockDigit) And 8) = 8) Then
             ReferenceSet = True
         Else
             ReferenceSet = False
         End If
 
         ' Parse the Reference Source lock bit
-        If ((CInt(Buf1) And 1) = 1) Then
+        If ((CInt(ClockDigit) And 1) = 1) Then
             ReferenceLock = True
         Else
             ReferenceLock = False
@@ -201,9 +201,9 @@ Partial Public Class Form1
         End If
 
         ' Parse LVCMOS output enable/disable state
-        Buf5 = Buf.Substring(37 - AdjustBuf, 1)
+        LvcmosDigit = Buf.Substring(37 - AdjustBuf, 1)
         ' Bit 4 of the digit at this offset set means the LVCMOS output is enabled.
-        If ((CInt(Buf5) And 4) = 4) Then
+        If ((CInt(LvcmosDigit) And 4) = 4) Then
             gLvcmosOut = True
         Else
             gLvcmosOut = False
@@ -260,8 +260,8 @@ Partial Public Class Form1
         Prescale.Text = PrescaleRate.ToString("n0")
         'compute LVCMOS frequency
         Freq = (Freq / PrescaleRate) / Divider
-        Dim LVCMOSFrequency As Double = PrescaleRate * Divider
-        If LVCMOSFrequency >= 100000 Then LVCMOSFreq.Text = Freq.ToString("n17") Else If LVCMOSFrequency >= 10000 Then LVCMOSFreq.Text = Freq.ToString("n16") Else If LVCMOSFrequency >= 1000 Then LVCMOSFreq.Text = Freq.ToString("n15") Else If LVCMOSFrequency >= 100 Then LVCMOSFreq.Text = Freq.ToString("n14") Else If LVCMOSFrequency >= 10 Then LVCMOSFreq.Text = Freq.ToString("n13") Else If LVCMOSFrequency >= 2 Then LVCMOSFreq.Text = Freq.ToString("n12") Else If LVCMOSFrequency < 2 Then LVCMOSFreq.Text = Freq.ToString("n11")
+        Dim TotalDivision As Double = PrescaleRate * Divider
+        If TotalDivision >= 100000 Then LVCMOSFreq.Text = Freq.ToString("n17") Else If TotalDivision >= 10000 Then LVCMOSFreq.Text = Freq.ToString("n16") Else If TotalDivision >= 1000 Then LVCMOSFreq.Text = Freq.ToString("n15") Else If TotalDivision >= 100 Then LVCMOSFreq.Text = Freq.ToString("n14") Else If TotalDivision >= 10 Then LVCMOSFreq.Text = Freq.ToString("n13") Else If TotalDivision >= 2 Then LVCMOSFreq.Text = Freq.ToString("n12") Else If TotalDivision < 2 Then LVCMOSFreq.Text = Freq.ToString("n11")
         ' All of the GUI textboxes have been filled at this point
 
         ' Set private variables that are read by the Script routine gFrequency, gPhase, gAmplitude, gPrescale, and gDivide
@@ -269,7 +269,7 @@ Partial Public Class Form1
             gFrequency = Freq2.Text
             gPhase = Phase2.Text
             gAmplitude = Amp2.Text
-            gPrescale = Prescale.Text()
+            gPrescale = Prescale.Text
             gDivide = CInt(Divide.Text).ToString()
         End If
 
@@ -537,14 +537,14 @@ Partial Public Class Form1
         Dim n As Integer
         Dim sw As Stopwatch
         Dim Dwell As String
-        Dim Errorflag As Boolean
+        Dim FieldOK As Boolean
 
 
         ' Show the current line number and line contents on the response box
         sw = Stopwatch.StartNew()
         My.Application.DoEvents()
         CommandBox.Text = "Loading Commands from a File"
-        ResponseBox.Text = "Line Number: " & LineNumber & vbCrLf & line.ToString & vbCrLf & vbCrLf
+        ResponseBox.Text = "Line Number: " & LineNumber & vbCrLf & line & vbCrLf & vbCrLf
 
         ' Default dwell time of 10 seconds
         Time = 10
@@ -554,7 +554,6 @@ Partial Public Class Form1
         PR = "none"
         D0 = "none"
         ' Set the output port
-        Port = ""
         Port = "COM" + ComGp1.Text
 
         ' Find the frequency field, up to the first tab
@@ -575,7 +574,7 @@ Partial Public Class Form1
         If (F0 = "E") Then F0 = "e"
 
         ' check if the frequency is a default value (e)
-        If (F0.ToString <> "e") Then
+        If (F0 <> "e") Then
             ' Fields are sent in the order frequency, phase, amplitude, prescale, divider. If a
             ' later field fails its check, the function returns False, but the earlier fields stay
             ' applied on the device.
@@ -605,7 +604,7 @@ Partial Public Class Form1
         If (P0 = "E") Then P0 = "e"
 
         ' check if the phase is a default value (e)
-        If (P0.ToString <> "e") Then
+        If (P0 <> "e") Then
             P0 = DegreesToBits(P0)
             If Not (VerifyPhase(P0)) Then Return False
             P0 = "P0 " & P0 & vbCrLf
@@ -627,9 +626,9 @@ Partial Public Class Form1
         If (V0 = "E") Then V0 = "e"
 
         ' check if the amplitude is a default value (e)
-        If (V0.ToString <> "e") Then
+        If (V0 <> "e") Then
             ' Convert amplitude to bits
-            Errorflag = VerifyAmplitude(V0) : If Errorflag = False Then Exit Function
+            FieldOK = VerifyAmplitude(V0) : If FieldOK = False Then Exit Function
             ' Amplitude is range-checked as a percent before conversion. Phase is the other way
             ' round: it is converted first and then checked in converted units.
             V0 = PercentToBits(V0)
@@ -652,9 +651,9 @@ Partial Public Class Form1
         If (PR = "E") Then PR = "e"
 
         ' check if the prescale is a default value (e)
-        If (PR.ToString <> "e") Then
+        If (PR <> "e") Then
             ' Valid values of PR are 1 and 2, sent as D for 1 and E for 2
-            Errorflag = VerifyPrescale(PR) : If Errorflag = False Then Exit Function
+            FieldOK = VerifyPrescale(PR) : If FieldOK = False Then Exit Function
             ' PR can only be "1" or "2" here, because VerifyPrescale accepts no other strings.
             If PR = "1" Then
                 PR = "D"
@@ -681,8 +680,8 @@ Partial Public Class Form1
         If (D0 = "E") Then D0 = "e"
 
         ' check if the Divider is a default value (e)
-        If (D0.ToString <> "e") Then
-            Errorflag = VerifyDivider(D0) : If Errorflag = False Then Exit Function
+        If (D0 <> "e") Then
+            FieldOK = VerifyDivider(D0) : If FieldOK = False Then Exit Function
             ' The device takes one less than the divider, matching the +1 added when it is read
             ' back. A divider of 10 is sent as "D0 9".
             D0 = "D0 " & CStr(CDbl(D0) - 1) & vbCrLf
@@ -704,8 +703,8 @@ Partial Public Class Form1
         If (Dwell = "E") Then Dwell = "e"
 
         ' check if the dwell time is a default value (e)
-        If (Dwell.ToString <> "e") Then
-            Errorflag = VerifyDwell(Dwell) : If Errorflag = False Then Exit Function
+        If (Dwell <> "e") Then
+            FieldOK = VerifyDwell(Dwell) : If FieldOK = False Then Exit Function
             ResponseBox.Text = ResponseBox.Text & "Waiting for " & Dwell & " seconds" & vbCrLf
             Time = CDbl(Dwell)
             Delay(Time)
@@ -719,7 +718,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Checks the layout ScriptLineProcessor reads: at most 5 tabs (six fields), no empty field
     ''' between two tabs, no trailing tab and no spaces. Lines with fewer fields pass, as does a
-    ''' leading tab, and an empty line returns True.
+    ''' leading tab. An empty line returns False.
     ''' </summary>
     Function VerifyScriptFile(ByVal line As String) As Boolean
 
@@ -734,7 +733,7 @@ Partial Public Class Form1
                 VerifyScriptFile = False
             End If
             If (line.Substring(i, 1) = vbTab) Then
-                tabcount += +1 ' Count tab characters
+                tabcount += 1 ' Count tab characters
                 If tabcount > 5 Then VerifyScriptFile = False ' Cannot have more than 5 tabs
                 If (i < line.Length - 1) Then
                     If line.Substring(i + 1, 1) = vbTab Then VerifyScriptFile = False ' Cannot have 2 sequential tabs

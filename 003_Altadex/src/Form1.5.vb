@@ -33,7 +33,7 @@ Partial Public Class Form1
                 ' The ten digits must fit in Int32 (at most 2147483647) or CInt throws. Example:
                 ' 123 and 4567890 give 1234567890, which is hex 499602D2. An Int32 has at most 8
                 ' hex digits, so PadHexTo8 always fits it.
-                Dim Freq As String = Hex(CInt(FreqInteger))
+                Dim Freq As String = Hex(FreqInteger)
                 ' The limit is checked on the Internal scale whatever clock is selected.
                 If VerifyFreq(ComputeFrequency(Freq, "Internal")) = False Then Return False
                 'pad Freq with leading zeros as needed
@@ -87,7 +87,7 @@ Partial Public Class Form1
 
                 Dim FreqInteger As Integer = CInt(line.Substring(2, 3) & line.Substring(6, 7))
                 ' Same column layout and limits as the table-0 branch.
-                Dim Freq As String = Hex(CInt(FreqInteger))
+                Dim Freq As String = Hex(FreqInteger)
                 If VerifyFreq(ComputeFrequency(Freq, "Internal")) = False Then Return False
                 'pad Freq with leading zeros as needed
                 Freq = PadHexTo8(Freq)
@@ -119,7 +119,7 @@ Partial Public Class Form1
         End Select
 
         CommandBox.Text = CommandString
-        Dim ComPort As String = ("COM" + ComGp1.Text)
+        Dim ComPort As String = "COM" + ComGp1.Text
         ResponseBox.Text = SendToPort(CommandString, ComPort, 3)
 
         'deal with case of failed command transmission
@@ -408,19 +408,18 @@ Partial Public Class Form1
     End Sub
 
     Private Sub SetToExternalClockToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetToExternalClockToolStripMenuItem.Click
-        Dim result As Integer = MsgBox("Do you have an external clock source connected to the 425A?", MsgBoxStyle.YesNo, "External Clock")
-        ' 6 and 7 are the MsgBoxResult values for Yes and No. Either answer goes on to send "C E".
+        Dim result As MsgBoxResult = MsgBox("Do you have an external clock source connected to the 425A?", MsgBoxStyle.YesNo, "External Clock")
+        ' Either answer goes on to send "C E".
         Select Case result
-            Case 6
+            Case MsgBoxResult.Yes
                 'yes selected no action needed
-            Case 7
+            Case MsgBoxResult.No
                 MsgBox("Connect an External Clock to the 425A Rear BNC Connector.", , "External Clock")
 
         End Select
 
-        Dim CmdString As String = "C E"
-        CmdString = CmdString + vbCrLf
-        Dim ComPort As String = ("COM" + ComGp1.Text)
+        Dim CmdString As String = "C E" & vbCrLf
+        Dim ComPort As String = "COM" + ComGp1.Text
         CommandBox.Text = CmdString
         'sendbyte command number is NOT the number of characters returned!
         ResponseBox.Text = SendToPort(CmdString, ComPort, 99)
@@ -428,9 +427,8 @@ Partial Public Class Form1
     End Sub
     Private Sub SetToInternalClockToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetToInternalClockToolStripMenuItem.Click
 
-        Dim CmdString As String = "C I"
-        CmdString = CmdString + vbCrLf
-        Dim ComPort As String = ("COM" + ComGp1.Text)
+        Dim CmdString As String = "C I" & vbCrLf
+        Dim ComPort As String = "COM" + ComGp1.Text
         CommandBox.Text = CmdString
         'sendbyte command number is NOT the number of characters returned!
         ResponseBox.Text = SendToPort(CmdString, ComPort, 99)
@@ -441,7 +439,7 @@ Partial Public Class Form1
     End Sub
     Private Sub SetTo10MHzReferenceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetTo10MHzReferenceToolStripMenuItem.Click
         Dim CmdString As String = "C R" & vbCrLf
-        Dim ComPort As String = ("COM" + ComGp1.Text)
+        Dim ComPort As String = "COM" + ComGp1.Text
         CommandBox.Text = CmdString
         ResponseBox.Text = SendToPort(CmdString, ComPort, 99)
         ClearDisplayBottom()
@@ -462,11 +460,9 @@ Partial Public Class Form1
     Private Sub LoadFromFileToRAMTableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadFromFileToRAMTableToolStripMenuItem.Click
         ' Starts True, so the first line must be a table-0 line.
         Dim Skip As Boolean = True
-        Dim Result As Integer = 0
-        Result = LoadSettings.ShowDialog()
+        Dim Result As System.Windows.Forms.DialogResult = LoadSettings.ShowDialog()
 
-        ' 1 is DialogResult.OK.
-        If Result = 1 Then 'user has selected a file in LoadSettings and did not press Cancel
+        If Result = DialogResult.OK Then 'user has selected a file in LoadSettings and did not press Cancel
             ' A Cancel in an earlier load set it to 2.
             StopRamLoad = 0
             Try
@@ -489,10 +485,10 @@ Partial Public Class Form1
                             ' are not undone.
                             Exit Sub
                         Else
-                            Dim Result1 As Boolean
-                            Dim TempAddress As String = (PadHexTo4(Hex(TableAddress)))
-                            Result1 = TableScriptLineProcessor(Line, TempAddress, Skip)
-                            If Result1 = False Then
+                            Dim LineAccepted As Boolean
+                            Dim TempAddress As String = PadHexTo4(Hex(TableAddress))
+                            LineAccepted = TableScriptLineProcessor(Line, TempAddress, Skip)
+                            If LineAccepted = False Then
                                 MsgBox(" Error in loading file for RAM Table, Exiting File", , "425 Script File")
                                 Exit Sub
                             Else
@@ -566,7 +562,7 @@ Partial Public Class Form1
         End If
         PrescaleValue = "PR " & PrescaleValue & vbCrLf
         CommandBox.Text = PrescaleValue
-        Dim ComPort As String = ("COM" + ComGp1.Text)
+        Dim ComPort As String = "COM" + ComGp1.Text
         ResponseBox.Text = SendToPort(PrescaleValue, ComPort, 1)
         ClearDisplayBottom()
 
@@ -583,7 +579,7 @@ Partial Public Class Form1
         DividerValue = CInt(DividerValue) - 1
         DividerValue = "D0 " & DividerValue & vbCrLf
         CommandBox.Text = DividerValue
-        Dim ComPort As String = ("COM" + ComGp1.Text)
+        Dim ComPort As String = "COM" + ComGp1.Text
         ResponseBox.Text = SendToPort(DividerValue, ComPort, 1)
         ClearDisplayBottom()
     End Sub
@@ -593,9 +589,9 @@ Partial Public Class Form1
         Try
 
             InputString = InputBox("The wait time is now " & gWait & " seconds. To change the wait time enter a number from 0.0001 to 999999.  This will be appended at the end of each line in the file of  displayed  settings", "Wait Time")
-            Dim TestString As Double = CDbl(InputString)
+            Dim WaitTime As Double = CDbl(InputString)
             ' Both limits are inclusive.
-            If (TestString < 0.0001) Or (TestString > 999999) Then
+            If (WaitTime < 0.0001) Or (WaitTime > 999999) Then
                 MsgBox("Invalid Wait Time", )
                 Exit Sub
             Else
@@ -617,7 +613,7 @@ Partial Public Class Form1
     Private Sub EnableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnableToolStripMenuItem.Click, TurnOnToolStripMenuItem.Click
         Dim CmdString As String = "A E" & vbCrLf
         CommandBox.Text = CmdString
-        Dim ComPort As String = ("COM" + ComGp1.Text)
+        Dim ComPort As String = "COM" + ComGp1.Text
         ResponseBox.Text = SendToPort(CmdString, ComPort, 99)
         ClearDisplayBottom()
 
@@ -625,7 +621,7 @@ Partial Public Class Form1
     Private Sub DisableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisableToolStripMenuItem.Click, TurnOffToolStripMenuItem.Click
         Dim CmdString As String = "A D" & vbCrLf
         CommandBox.Text = CmdString
-        Dim ComPort As String = ("COM" + ComGp1.Text)
+        Dim ComPort As String = "COM" + ComGp1.Text
         ResponseBox.Text = SendToPort(CmdString, ComPort, 99)
         ClearDisplayBottom()
 
