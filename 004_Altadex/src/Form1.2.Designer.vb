@@ -28,8 +28,8 @@ Partial Class Form1
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveToFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PhaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FrequencyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AttenuationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents COMPortToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetGroup1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents QueryButton As System.Windows.Forms.Button
@@ -39,7 +39,7 @@ Partial Class Form1
     Friend WithEvents CmdLabel As System.Windows.Forms.Label
     Friend WithEvents RespLabel As System.Windows.Forms.Label
     Friend WithEvents InstLabel As System.Windows.Forms.Label
-    Friend WithEvents UtilityToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Set2FrequencyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Set1FrequencyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Set0FrequencyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -55,6 +55,6 @@ Partial Class Form1
     Friend WithEvents ClearComputerDisplayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveCurrentSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CommandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QueryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents QueryCurrent1940ASettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -62,12 +62,12 @@ Partial Class Form1
         Me.SaveToFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AppendSettingsToFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.AttenuationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set3FrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set2FrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set1FrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set0FrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PhaseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetPhase3ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetPhase2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetPhase1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -81,14 +81,14 @@ Partial Class Form1
         Me.SetGroup1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetGroup0ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ViewAvailableCOMPortsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.UtilityToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ClearToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ClearComputerDisplayToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ClearSettingsToFactoryDefaultsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ClearExternalClockFrequencyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SaveCurrentSettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SaveExternalClockFrequencyToConfigFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CommandToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.QueryToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.QueryCurrent1940ASettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.QueryBackupSettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ClockToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -96,7 +96,7 @@ Partial Class Form1
         Me.Set409AToExternalClockOperationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Set409AToInternalClockOperationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SetClockMultiplierForExternalClockToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CommandToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.CommandToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SendACommandToGroup1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SendACommandToGroup0ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.QueryButton = New System.Windows.Forms.Button
@@ -693,7 +693,7 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.AttenuationToolStripMenuItem, Me.FrequencyToolStripMenuItem, Me.AmplitudeToolStripMenuItem, Me.COMPortToolStripMenuItem, Me.UtilityToolStripMenuItem1, Me.SaveToolStripMenuItem, Me.CommandToolStripMenuItem, Me.ClockToolStripMenuItem, Me.CommandToolStripMenuItem1})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.FrequencyToolStripMenuItem, Me.PhaseToolStripMenuItem, Me.AmplitudeToolStripMenuItem, Me.COMPortToolStripMenuItem, Me.ClearToolStripMenuItem, Me.SaveToolStripMenuItem, Me.QueryToolStripMenuItem, Me.ClockToolStripMenuItem, Me.CommandToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(969, 24)
@@ -738,12 +738,12 @@ Partial Class Form1
         Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(219, 22)
         Me.ExitToolStripMenuItem.Text = "Exit"
         '
-        'AttenuationToolStripMenuItem
+        'FrequencyToolStripMenuItem
         '
-        Me.AttenuationToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Set3FrequencyToolStripMenuItem, Me.Set2FrequencyToolStripMenuItem, Me.Set1FrequencyToolStripMenuItem, Me.Set0FrequencyToolStripMenuItem})
-        Me.AttenuationToolStripMenuItem.Name = "AttenuationToolStripMenuItem"
-        Me.AttenuationToolStripMenuItem.Size = New System.Drawing.Size(70, 20)
-        Me.AttenuationToolStripMenuItem.Text = "Frequency"
+        Me.FrequencyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Set3FrequencyToolStripMenuItem, Me.Set2FrequencyToolStripMenuItem, Me.Set1FrequencyToolStripMenuItem, Me.Set0FrequencyToolStripMenuItem})
+        Me.FrequencyToolStripMenuItem.Name = "FrequencyToolStripMenuItem"
+        Me.FrequencyToolStripMenuItem.Size = New System.Drawing.Size(70, 20)
+        Me.FrequencyToolStripMenuItem.Text = "Frequency"
         '
         'Set3FrequencyToolStripMenuItem
         '
@@ -769,12 +769,12 @@ Partial Class Form1
         Me.Set0FrequencyToolStripMenuItem.Size = New System.Drawing.Size(201, 22)
         Me.Set0FrequencyToolStripMenuItem.Text = "Set Output 0 Frequency"
         '
-        'FrequencyToolStripMenuItem
+        'PhaseToolStripMenuItem
         '
-        Me.FrequencyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetPhase3ToolStripMenuItem, Me.SetPhase2ToolStripMenuItem, Me.SetPhase1ToolStripMenuItem, Me.SetPhase0ToolStripMenuItem})
-        Me.FrequencyToolStripMenuItem.Name = "FrequencyToolStripMenuItem"
-        Me.FrequencyToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
-        Me.FrequencyToolStripMenuItem.Text = "Phase"
+        Me.PhaseToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetPhase3ToolStripMenuItem, Me.SetPhase2ToolStripMenuItem, Me.SetPhase1ToolStripMenuItem, Me.SetPhase0ToolStripMenuItem})
+        Me.PhaseToolStripMenuItem.Name = "PhaseToolStripMenuItem"
+        Me.PhaseToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
+        Me.PhaseToolStripMenuItem.Text = "Phase"
         '
         'SetPhase3ToolStripMenuItem
         '
@@ -857,12 +857,12 @@ Partial Class Form1
         Me.ViewAvailableCOMPortsToolStripMenuItem.Size = New System.Drawing.Size(234, 22)
         Me.ViewAvailableCOMPortsToolStripMenuItem.Text = "View Available COM Ports"
         '
-        'UtilityToolStripMenuItem1
+        'ClearToolStripMenuItem
         '
-        Me.UtilityToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ClearComputerDisplayToolStripMenuItem, Me.ClearSettingsToFactoryDefaultsToolStripMenuItem, Me.ClearExternalClockFrequencyToolStripMenuItem})
-        Me.UtilityToolStripMenuItem1.Name = "UtilityToolStripMenuItem1"
-        Me.UtilityToolStripMenuItem1.Size = New System.Drawing.Size(44, 20)
-        Me.UtilityToolStripMenuItem1.Text = "Clear"
+        Me.ClearToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ClearComputerDisplayToolStripMenuItem, Me.ClearSettingsToFactoryDefaultsToolStripMenuItem, Me.ClearExternalClockFrequencyToolStripMenuItem})
+        Me.ClearToolStripMenuItem.Name = "ClearToolStripMenuItem"
+        Me.ClearToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
+        Me.ClearToolStripMenuItem.Text = "Clear"
         '
         'ClearComputerDisplayToolStripMenuItem
         '
@@ -901,13 +901,13 @@ Partial Class Form1
         Me.SaveExternalClockFrequencyToConfigFileToolStripMenuItem.Size = New System.Drawing.Size(300, 22)
         Me.SaveExternalClockFrequencyToConfigFileToolStripMenuItem.Text = "Save External Clock Frequency to Config File"
         '
-        'CommandToolStripMenuItem
+        'QueryToolStripMenuItem
         '
-        Me.CommandToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.QueryCurrent1940ASettingsToolStripMenuItem, Me.QueryBackupSettingsToolStripMenuItem})
-        Me.CommandToolStripMenuItem.Name = "CommandToolStripMenuItem"
-        Me.CommandToolStripMenuItem.Size = New System.Drawing.Size(49, 20)
-        Me.CommandToolStripMenuItem.Text = "Query"
-        Me.CommandToolStripMenuItem.Visible = False
+        Me.QueryToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.QueryCurrent1940ASettingsToolStripMenuItem, Me.QueryBackupSettingsToolStripMenuItem})
+        Me.QueryToolStripMenuItem.Name = "QueryToolStripMenuItem"
+        Me.QueryToolStripMenuItem.Size = New System.Drawing.Size(49, 20)
+        Me.QueryToolStripMenuItem.Text = "Query"
+        Me.QueryToolStripMenuItem.Visible = False
         '
         'QueryCurrent1940ASettingsToolStripMenuItem
         '
@@ -954,12 +954,12 @@ Partial Class Form1
         Me.SetClockMultiplierForExternalClockToolStripMenuItem.Size = New System.Drawing.Size(264, 22)
         Me.SetClockMultiplierForExternalClockToolStripMenuItem.Text = "Set Clock Multiplier "
         '
-        'CommandToolStripMenuItem1
+        'CommandToolStripMenuItem
         '
-        Me.CommandToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SendACommandToGroup1ToolStripMenuItem, Me.SendACommandToGroup0ToolStripMenuItem, Me.DisplayCurrentSettingsToolStripMenuItem})
-        Me.CommandToolStripMenuItem1.Name = "CommandToolStripMenuItem1"
-        Me.CommandToolStripMenuItem1.Size = New System.Drawing.Size(66, 20)
-        Me.CommandToolStripMenuItem1.Text = "Command"
+        Me.CommandToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SendACommandToGroup1ToolStripMenuItem, Me.SendACommandToGroup0ToolStripMenuItem, Me.DisplayCurrentSettingsToolStripMenuItem})
+        Me.CommandToolStripMenuItem.Name = "CommandToolStripMenuItem"
+        Me.CommandToolStripMenuItem.Size = New System.Drawing.Size(66, 20)
+        Me.CommandToolStripMenuItem.Text = "Command"
         '
         'SendACommandToGroup1ToolStripMenuItem
         '
