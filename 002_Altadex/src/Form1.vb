@@ -85,12 +85,12 @@ Public Class Form1
     ''' field or failed command stops the run.
     ''' </summary>
     Private Sub LoadFromFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadFromFileToolStripMenuItem.Click
-        Dim LoadResult As System.Windows.Forms.DialogResult
+        Dim LoadResult As Windows.Forms.DialogResult
         Dim SettingsFile As String
         Dim LineSucceeded As Boolean
         ' Any result other than OK does nothing.
         LoadResult = LoadSettings.ShowDialog()
-        If LoadResult = DialogResult.OK Then
+        If LoadResult = Windows.Forms.DialogResult.OK Then
             Try
                 'Open the File
                 Using SR As System.IO.StreamReader = New System.IO.StreamReader(LoadSettings.FileName)
@@ -146,7 +146,7 @@ Public Class Form1
     ''' chosen file. If either group has an empty field, nothing is written.
     ''' </summary>
     Private Sub SaveToFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToFileToolStripMenuItem.Click
-        Dim SaveResult As System.Windows.Forms.DialogResult
+        Dim SaveResult As Windows.Forms.DialogResult
         Dim SettingsFile As String = ""
         Dim WriteFlag As Boolean = True
         Dim Atten_0 As Integer
@@ -157,7 +157,7 @@ Public Class Form1
 
         SaveResult = SaveSettings.ShowDialog()
 
-        If SaveResult = DialogResult.OK Then
+        If SaveResult = Windows.Forms.DialogResult.OK Then
             If VerifyScriptLine(Freq0A.Text, Freq0B.Text, Atten0A.Text, Atten0B.Text, 0) Then
 
                 Freq_0 = CDbl(Freq0A.Text)
@@ -185,7 +185,7 @@ Public Class Form1
             End If
         End If
 
-        If SaveResult = DialogResult.OK Then
+        If SaveResult = Windows.Forms.DialogResult.OK Then
             ' The group 1 line uses the FileLine slots shifted by one, but it produces the same
             ' layout as the group 0 line.
             If VerifyScriptLine(Freq1A.Text, Freq1B.Text, Atten1A.Text, Atten1B.Text, 1) Then
@@ -211,7 +211,7 @@ Public Class Form1
 
         ' Both groups must pass VerifyScriptLine, so the file never ends up holding only one
         ' group.
-        If WriteFlag = True And SaveResult = DialogResult.OK Then
+        If WriteFlag = True And SaveResult = Windows.Forms.DialogResult.OK Then
             My.Computer.FileSystem.WriteAllText(SaveSettings.FileName, SettingsFile, False)
         End If
 
@@ -222,7 +222,7 @@ Public Class Form1
     ''' empty field is skipped while the other is still written.
     ''' </summary>
     Private Sub AppendSettingsToFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AppendSettingsToFileToolStripMenuItem.Click
-        Dim AppendResult As System.Windows.Forms.DialogResult
+        Dim AppendResult As Windows.Forms.DialogResult
         Dim SettingsFile As String = ""
 
         Dim Atten_0 As Integer
@@ -237,7 +237,7 @@ Public Class Form1
         SaveSettings.OverwritePrompt = False
         AppendResult = SaveSettings.ShowDialog()
 
-        If AppendResult = DialogResult.OK Then
+        If AppendResult = Windows.Forms.DialogResult.OK Then
             If VerifyScriptLine(Freq0A.Text, Freq0B.Text, Atten0A.Text, Atten0B.Text, 0) Then
 
                 Freq_0 = CDbl(Freq0A.Text)
@@ -257,7 +257,7 @@ Public Class Form1
             End If
         End If
 
-        If AppendResult = DialogResult.OK Then
+        If AppendResult = Windows.Forms.DialogResult.OK Then
             If VerifyScriptLine(Freq1A.Text, Freq1B.Text, Atten1A.Text, Atten1B.Text, 1) Then
 
                 Freq_0 = CDbl(Freq1A.Text)
