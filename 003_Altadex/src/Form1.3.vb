@@ -77,9 +77,9 @@ Partial Public Class Form1
     End Sub
  
     Private Sub LoadFromFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadFromFileToolStripMenuItem.Click
-        Dim Result As System.Windows.Forms.DialogResult = LoadSettings.ShowDialog()
+        Dim Result As Windows.Forms.DialogResult = LoadSettings.ShowDialog()
         ' Cancel or closing the dialog loads nothing.
-        If Result = DialogResult.OK Then
+        If Result = Windows.Forms.DialogResult.OK Then
             Try
                 Dim Line As String
                 Dim LineCount As Long = 1
@@ -137,9 +137,9 @@ Partial Public Class Form1
         Try
             'Note DialogResult gets set for the button with the focus when enter is pressed or a button is pressed.  
             'Hopefully, it is set by now 
-            Dim SaveResult As System.Windows.Forms.DialogResult = SaveSettings.ShowDialog()
+            Dim SaveResult As Windows.Forms.DialogResult = SaveSettings.ShowDialog()
             ' Any result other than Cancel goes on to write.
-            If SaveResult = DialogResult.Cancel Then
+            If SaveResult = Windows.Forms.DialogResult.Cancel Then
                 Exit Sub
             End If
             Dim SaveString As String = ""
@@ -165,8 +165,8 @@ Partial Public Class Form1
         Try
             'Note DialogResult gets set for the button with the focus when enter is pressed or a button is pressed.  
             'Hopefully, it is set by now 
-            Dim SaveResult As System.Windows.Forms.DialogResult = SaveSettings.ShowDialog()
-            If SaveResult = DialogResult.Cancel Then
+            Dim SaveResult As Windows.Forms.DialogResult = SaveSettings.ShowDialog()
+            If SaveResult = Windows.Forms.DialogResult.Cancel Then
                 Exit Sub
             End If
             Dim SaveString As String = ""

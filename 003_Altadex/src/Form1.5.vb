@@ -460,9 +460,9 @@ Partial Public Class Form1
     Private Sub LoadFromFileToRAMTableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadFromFileToRAMTableToolStripMenuItem.Click
         ' Starts True, so the first line must be a table-0 line.
         Dim Skip As Boolean = True
-        Dim Result As System.Windows.Forms.DialogResult = LoadSettings.ShowDialog()
+        Dim Result As Windows.Forms.DialogResult = LoadSettings.ShowDialog()
 
-        If Result = DialogResult.OK Then 'user has selected a file in LoadSettings and did not press Cancel
+        If Result = Windows.Forms.DialogResult.OK Then 'user has selected a file in LoadSettings and did not press Cancel
             ' A Cancel in an earlier load set it to 2.
             StopRamLoad = 0
             Try
