@@ -98,13 +98,13 @@ Partial Public Class Form1
         '   Does a StreamRead of the file
         '   Each line read is displayed and passed to the ScriptLineProcessor
 
-        Dim SelectDiagResult As Integer = 0
+        Dim SelectDiagResult As Windows.Forms.DialogResult
         Dim StreamReadLineString As String
 
         '''''Show Load From File Dialog (file:  LoadSettings)
         SelectDiagResult = LoadSettings.ShowDialog
-        '''''Determine if OK was pressed on Load Settings Diag Box (Result ="1" for OK, "2" for CANCEL)
-        If SelectDiagResult <> 1 Then
+        '''''Determine if OK was pressed on Load Settings Diag Box
+        If SelectDiagResult <> Windows.Forms.DialogResult.OK Then
             Exit Sub
         End If
 
@@ -129,10 +129,10 @@ Partial Public Class Form1
                         Exit Sub
                     End If
                     ' Puts the contents of the file being read into the ResponseBox.Text
-                    ResponseBox.Text = (ResponseBox.Text + StreamReadLineString)
+                    ResponseBox.Text = ResponseBox.Text + StreamReadLineString
                     ' The line is echoed before it is processed, so after a failure the last line
                     ' shown is the one that failed.
-                    ResponseBox.Text = (ResponseBox.Text + vbCrLf)
+                    ResponseBox.Text = ResponseBox.Text + vbCrLf
 
                     Dim ScriptLineProcessSuccess As Boolean
                     ' Lines go to the device in file order. The first failure stops all later
@@ -159,12 +159,12 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub SaveToFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToFileToolStripMenuItem.Click
         Try
-            Dim SelectDiagResult As Integer = 0
+            Dim SelectDiagResult As Windows.Forms.DialogResult
             SelectDiagResult = SaveSettings.ShowDialog
 
-            ' Only Cancel exits here. Every output block below also requires OK (1), so any other
+            ' Only Cancel exits here. Every output block below also requires OK, so any other
             ' dialog result writes nothing.
-            If SelectDiagResult = 2 Then
+            If SelectDiagResult = Windows.Forms.DialogResult.Cancel Then
                 Exit Sub 'The cancel button was pressed
             End If
             Dim StringOut As String
@@ -173,7 +173,7 @@ Partial Public Class Form1
 
             StringOut = ""
 
-            If SelectDiagResult = 1 And CheckBox0.Checked = True Then
+            If SelectDiagResult = Windows.Forms.DialogResult.OK And CheckBox0.Checked = True Then
                 If VerifyScriptLine(Freq0.Text, Phase0Hex.Text, Amp0Hex.Text, 0) Then
                     ' Example: frequency 10.5, phase 4096 and amplitude 512 give "0 010.5000000
                     ' 04096 0512 0001", 29 characters as the loader requires.
@@ -189,7 +189,7 @@ Partial Public Class Form1
             End If
 
             '# add 1
-            If SelectDiagResult = 1 And CheckBox1.Checked = True Then
+            If SelectDiagResult = Windows.Forms.DialogResult.OK And CheckBox1.Checked = True Then
                 If VerifyScriptLine(Freq1.Text, Phase1Hex.Text, Amp1Hex.Text, 1) Then
                     StringOut = StringOut +
                         "1 " + CDbl(Freq1.Text).ToString("000.0000000") + " " +
@@ -203,7 +203,7 @@ Partial Public Class Form1
             End If
 
             '# add 2
-            If SelectDiagResult = 1 And CheckBox2.Checked = True Then
+            If SelectDiagResult = Windows.Forms.DialogResult.OK And CheckBox2.Checked = True Then
                 If VerifyScriptLine(Freq2.Text, Phase2Hex.Text, Amp2Hex.Text, 2) Then
                     StringOut = StringOut +
                         "2 " + CDbl(Freq2.Text).ToString("000.0000000") + " " +
@@ -217,7 +217,7 @@ Partial Public Class Form1
             End If
 
             '# add 3
-            If SelectDiagResult = 1 And CheckBox3.Checked = True Then
+            If SelectDiagResult = Windows.Forms.DialogResult.OK And CheckBox3.Checked = True Then
                 If VerifyScriptLine(Freq3.Text, Phase3Hex.Text, Amp3Hex.Text, 3) Then
                     StringOut = StringOut +
                         "3 " + CDbl(Freq3.Text).ToString("000.0000000") + " " +
@@ -252,7 +252,7 @@ Partial Public Class Form1
 
         ' The overwrite warning is turned off because the chosen file is added to, not replaced.
         SaveSettings.OverwritePrompt = False
-        Dim SelectDiagResult As Integer = 0
+        Dim SelectDiagResult As Windows.Forms.DialogResult
         SelectDiagResult = SaveSettings.ShowDialog
         Dim StringOut As String
         Dim VerifiedInputScriptLine As Boolean = True
@@ -260,7 +260,7 @@ Partial Public Class Form1
 
         StringOut = ""
 
-        If SelectDiagResult = 1 And CheckBox0.Checked = True Then
+        If SelectDiagResult = Windows.Forms.DialogResult.OK And CheckBox0.Checked = True Then
             If VerifyScriptLine(Freq0.Text, Phase0Hex.Text, Amp0Hex.Text, 0) Then
                 StringOut = "0 " +
                     CDbl(Freq0.Text).ToString("000.0000000") + " " +
@@ -274,7 +274,7 @@ Partial Public Class Form1
         End If
 
         '# add 1
-        If SelectDiagResult = 1 And CheckBox1.Checked = True Then
+        If SelectDiagResult = Windows.Forms.DialogResult.OK And CheckBox1.Checked = True Then
             If VerifyScriptLine(Freq1.Text, Phase1Hex.Text, Amp1Hex.Text, 1) Then
                 StringOut = StringOut +
                     "1 " + CDbl(Freq1.Text).ToString("000.0000000") + " " +
@@ -288,7 +288,7 @@ Partial Public Class Form1
         End If
 
         '# add 2
-        If SelectDiagResult = 1 And CheckBox2.Checked = True Then
+        If SelectDiagResult = Windows.Forms.DialogResult.OK And CheckBox2.Checked = True Then
             If VerifyScriptLine(Freq2.Text, Phase2Hex.Text, Amp2Hex.Text, 2) Then
                 StringOut = StringOut +
                     "2 " + CDbl(Freq2.Text).ToString("000.0000000") + " " +
@@ -302,7 +302,7 @@ Partial Public Class Form1
         End If
 
         '# add 3
-        If SelectDiagResult = 1 And CheckBox3.Checked = True Then
+        If SelectDiagResult = Windows.Forms.DialogResult.OK And CheckBox3.Checked = True Then
             If VerifyScriptLine(Freq3.Text, Phase3Hex.Text, Amp3Hex.Text, 3) Then
                 StringOut = StringOut +
                     "3 " + CDbl(Freq3.Text).ToString("000.0000000") + " " +
@@ -336,18 +336,18 @@ Partial Public Class Form1
         Dim InputString As String = InputBox("Enter Frequency in MHz. This menu selection assumes your are using the internal clock", _
                                              "Frequency for Output 3")
 
-        Dim VerifiedInputString As Boolean
-        VerifiedInputString = VerifyFreq(InputString)
-        If VerifiedInputString = False Then Exit Sub
+        Dim InputVerified As Boolean
+        InputVerified = VerifyFreq(InputString)
+        If InputVerified = False Then Exit Sub
 
         ' The frequency text is sent exactly as typed once VerifyFreq accepts it. The prompt asks
         ' for MHz with the internal clock.
         Dim CommandString As String = "f3 " + InputString + vbCrLf
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
+        Dim PortName As String = "COM" + ComGp1.Text
         CommandBox.Text = CommandString
 
         ' Call "SendToPort" subroutine, send data in "CommandString" to port in "SendCOmmand to Port"
-        ResponseBox.Text = SendToPort(CommandString, SendCommandToPort, 1)
+        ResponseBox.Text = SendToPort(CommandString, PortName, 1)
 
     End Sub
 
@@ -355,15 +355,15 @@ Partial Public Class Form1
         Dim InputString As String = InputBox("Enter Frequency in MHz. This menu selection assumes your are using the internal clock", _
                                              "Frequency for Ouput 2")
 
-        Dim VerifiedInputString As Boolean
-        VerifiedInputString = VerifyFreq(InputString)
-        If VerifiedInputString = False Then Exit Sub
+        Dim InputVerified As Boolean
+        InputVerified = VerifyFreq(InputString)
+        If InputVerified = False Then Exit Sub
 
         Dim CommandString As String = "f2 " + InputString + vbCrLf
         CommandBox.Text = CommandString
 
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
-        ResponseBox.Text = SendToPort(CommandString, SendCommandToPort, 1)
+        Dim PortName As String = "COM" + ComGp1.Text
+        ResponseBox.Text = SendToPort(CommandString, PortName, 1)
 
     End Sub
 
@@ -371,15 +371,15 @@ Partial Public Class Form1
         Dim InputString As String = InputBox("Enter Frequency in MHz. This menu selection assumes your are using the internal clock", _
                                              "Frequency for Output 1")
 
-        Dim VerifiedInputString As Boolean
-        VerifiedInputString = VerifyFreq(InputString)
-        If VerifiedInputString = False Then Exit Sub
+        Dim InputVerified As Boolean
+        InputVerified = VerifyFreq(InputString)
+        If InputVerified = False Then Exit Sub
 
         Dim CommandString As String = "f1 " + InputString + vbCrLf
         CommandBox.Text = CommandString
 
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
-        ResponseBox.Text = SendToPort(CommandString, SendCommandToPort, 1)
+        Dim PortName As String = "COM" + ComGp1.Text
+        ResponseBox.Text = SendToPort(CommandString, PortName, 1)
 
     End Sub
 
@@ -387,15 +387,15 @@ Partial Public Class Form1
         Dim InputString As String = InputBox("Enter Frequency in MHz. This menu selection assumes your are using the internal clock", _
                                              "Frequency for Output 0")
 
-        Dim VerifiedInputString As Boolean
-        VerifiedInputString = VerifyFreq(InputString)
-        If VerifiedInputString = False Then Exit Sub
+        Dim InputVerified As Boolean
+        InputVerified = VerifyFreq(InputString)
+        If InputVerified = False Then Exit Sub
 
         Dim CommandString As String = "f0 " + InputString + vbCrLf
         CommandBox.Text = CommandString
 
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
-        ResponseBox.Text = SendToPort(CommandString, SendCommandToPort, 1)
+        Dim PortName As String = "COM" + ComGp1.Text
+        ResponseBox.Text = SendToPort(CommandString, PortName, 1)
 
     End Sub
 
@@ -403,48 +403,48 @@ Partial Public Class Form1
         Dim InputString As String = InputBox("Enter an Integer number between 0 to 16383. Phase is N*360/16384 where N is the value you entered", _
                                              "Phase for Output 3", "", -1, -1)
 
-        Dim VerifiedInputString As Boolean
-        VerifiedInputString = VerifyPhase(InputString)
-        If VerifiedInputString = False Then Exit Sub
+        Dim InputVerified As Boolean
+        InputVerified = VerifyPhase(InputString)
+        If InputVerified = False Then Exit Sub
 
 
         ' Phase is N*360/16384 degrees, so N = 4096 is 90 degrees and N = 16383 is just under 360.
         Dim CommandString As String = "P3" + " " + InputString + vbCrLf
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
+        Dim PortName As String = "COM" + ComGp1.Text
 
         ' Only the entered value is shown in CommandBox, not the "P3" prefix that is actually
         ' sent.
         CommandBox.Text = InputString + vbCrLf
-        ResponseBox.Text = SendToPort(CommandString, SendCommandToPort, 1)
+        ResponseBox.Text = SendToPort(CommandString, PortName, 1)
     End Sub
 
     Private Sub SetPhase2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetPhase2ToolStripMenuItem.Click
         Dim InputString As String = InputBox("Enter an Integer number between 0 to 16383. Phase is N*360/16384 where N is the value you entered", _
                                                    "Phase for Output 2", "", -1, -1)
-        Dim VerifiedInputString As Boolean
-        VerifiedInputString = VerifyPhase(InputString)
-        If VerifiedInputString = False Then Exit Sub
+        Dim InputVerified As Boolean
+        InputVerified = VerifyPhase(InputString)
+        If InputVerified = False Then Exit Sub
 
         Dim CommandString As String = "P2" + " " + InputString + vbCrLf
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
+        Dim PortName As String = "COM" + ComGp1.Text
 
         CommandBox.Text = InputString + vbCrLf
-        ResponseBox.Text = SendToPort(CommandString, SendCommandToPort, 1)
+        ResponseBox.Text = SendToPort(CommandString, PortName, 1)
 
     End Sub
 
     Private Sub SetPhase1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetPhase1ToolStripMenuItem.Click
         Dim InputString As String = InputBox("Enter an Integer number between 0 to 16383. Phase is N*360/16384 where N is the value you entered", _
                                              "Phase for Output 1", "", -1, -1)
-        Dim VerifiedInputString As Boolean
-        VerifiedInputString = VerifyPhase(InputString)
-        If VerifiedInputString = False Then Exit Sub
+        Dim InputVerified As Boolean
+        InputVerified = VerifyPhase(InputString)
+        If InputVerified = False Then Exit Sub
 
         Dim CommandString As String = "P1" + " " + InputString + vbCrLf
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
+        Dim PortName As String = "COM" + ComGp1.Text
 
         CommandBox.Text = InputString + vbCrLf
-        ResponseBox.Text = SendToPort(CommandString, SendCommandToPort, 1)
+        ResponseBox.Text = SendToPort(CommandString, PortName, 1)
 
     End Sub
 
@@ -452,47 +452,47 @@ Partial Public Class Form1
         Dim InputString As String = InputBox("Enter an Integer number between 0 to 16383. Phase is N*360/16384 where N is the value you entered", _
                                              "Phase for Output 0", "", -1, -1)
 
-        Dim VerifiedInputString As Boolean
-        VerifiedInputString = VerifyPhase(InputString)
-        If VerifiedInputString = False Then Exit Sub
+        Dim InputVerified As Boolean
+        InputVerified = VerifyPhase(InputString)
+        If InputVerified = False Then Exit Sub
 
         Dim CommandString As String = "P0" + " " + InputString + vbCrLf
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
+        Dim PortName As String = "COM" + ComGp1.Text
 
         CommandBox.Text = InputString + vbCrLf
-        ResponseBox.Text = SendToPort(CommandString, SendCommandToPort, 1)
+        ResponseBox.Text = SendToPort(CommandString, PortName, 1)
     End Sub
 
     Private Sub SetAmplitude3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetOutput3AmplitudeToolStripMenuItem.Click
         Dim InputString As String = InputBox("Enter an Integer number between 0 and 1023. Amplitude is N/1023 where N is the value you entered", _
                                              "Amplitude in Percent of Full Scale for Output 3", "", -1, -1)
 
-        Dim VerifiedInputString As Boolean
-        VerifiedInputString = VerifyAmplitude(InputString)
-        If VerifiedInputString = False Then Exit Sub
+        Dim InputVerified As Boolean
+        InputVerified = VerifyAmplitude(InputString)
+        If InputVerified = False Then Exit Sub
 
         ' Amplitude is N/1023 of full scale, so N = 512 is about 50 percent and N = 1023 is full
         ' scale.
         Dim CommandString As String = "V3" + " " + InputString + vbCrLf
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
+        Dim PortName As String = "COM" + ComGp1.Text
 
         CommandBox.Text = InputString + vbCrLf
-        ResponseBox.Text = SendToPort(CommandString, SendCommandToPort, 1)
+        ResponseBox.Text = SendToPort(CommandString, PortName, 1)
     End Sub
 
     Private Sub SetAmplitude2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetOutput2AmplitudeToolStripMenuItem.Click
         Dim InputString As String = InputBox("Enter an Integer number between 0 and 1023. Amplitude is N/1023 where N is the value you entered", _
                                              "Amplitude in Percent of Full Scale for Output 2", "", -1, -1)
 
-        Dim VerifiedInputString As Boolean
-        VerifiedInputString = VerifyAmplitude(InputString)
-        If VerifiedInputString = False Then Exit Sub
+        Dim InputVerified As Boolean
+        InputVerified = VerifyAmplitude(InputString)
+        If InputVerified = False Then Exit Sub
 
         Dim CommandString As String = "V2" + " " + InputString + vbCrLf
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
+        Dim PortName As String = "COM" + ComGp1.Text
 
         CommandBox.Text = InputString + vbCrLf
-        ResponseBox.Text = SendToPort(CommandString, SendCommandToPort, 1)
+        ResponseBox.Text = SendToPort(CommandString, PortName, 1)
 
     End Sub
 
@@ -500,30 +500,30 @@ Partial Public Class Form1
         Dim InputString As String = InputBox("Enter an Integer number between 0 and 1023. Amplitude is N/1023 where N is the value you entered", _
                                              "Amplitude in Percent of Full Scale for Output 1", "", -1, -1)
 
-        Dim VerifiedInputString As Boolean
-        VerifiedInputString = VerifyAmplitude(InputString)
-        If VerifiedInputString = False Then Exit Sub
+        Dim InputVerified As Boolean
+        InputVerified = VerifyAmplitude(InputString)
+        If InputVerified = False Then Exit Sub
 
         Dim CommandString As String = "V1" + " " + InputString + vbCrLf
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
+        Dim PortName As String = "COM" + ComGp1.Text
 
         CommandBox.Text = InputString + vbCrLf
-        ResponseBox.Text = SendToPort(CommandString, SendCommandToPort, 1)
+        ResponseBox.Text = SendToPort(CommandString, PortName, 1)
     End Sub
 
     Private Sub SetAmplitude0ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetOutput0AmplitudeToolStripMenuItem.Click
         Dim InputString As String = InputBox("Enter an Integer number between 0 and 1023. Amplitude is N/1023 where N is the value you entered", _
                                              "Amplitude in Percent of Full Scale for Output 0", "", -1, -1)
 
-        Dim VerifiedInputString As Boolean
-        VerifiedInputString = VerifyAmplitude(InputString)
-        If VerifiedInputString = False Then Exit Sub
+        Dim InputVerified As Boolean
+        InputVerified = VerifyAmplitude(InputString)
+        If InputVerified = False Then Exit Sub
 
         Dim CommandString As String = "V0" + " " + InputString + vbCrLf
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
+        Dim PortName As String = "COM" + ComGp1.Text
 
         CommandBox.Text = InputString + vbCrLf
-        ResponseBox.Text = SendToPort(CommandString, SendCommandToPort, 1)
+        ResponseBox.Text = SendToPort(CommandString, PortName, 1)
 
     End Sub
 
@@ -560,9 +560,9 @@ Partial Public Class Form1
 
         CommandBox.Text = CommandString
 
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
+        Dim PortName As String = "COM" + ComGp1.Text
 
-        ResponseBox.Text = SendToPort(CommandString, SendCommandToPort, 99)
+        ResponseBox.Text = SendToPort(CommandString, PortName, 99)
 
     End Sub
 
@@ -584,9 +584,9 @@ Partial Public Class Form1
         InputString = UCase(InputString)
         InputString = InputString + vbCrLf
 
-        Dim SendCommandToPort As String = "COM" + ComGp1.Text
+        Dim PortName As String = "COM" + ComGp1.Text
         CommandBox.Text = InputString
-        ResponseBox.Text = SendToPort(InputString, SendCommandToPort, 99)
+        ResponseBox.Text = SendToPort(InputString, PortName, 99)
 
     End Sub
 
@@ -609,10 +609,10 @@ Partial Public Class Form1
         ' above, they then become the power-up settings.
         CommandToSend = "s" +
                           vbCrLf
-        Dim SendCommandtoPort As String = "COM" + ComGp1.Text
+        Dim PortName As String = "COM" + ComGp1.Text
         CommandBox.Text = CommandToSend
         Dim ReturnString As String
-        ReturnString = SendToPort(CommandToSend, SendCommandtoPort, 1)
+        ReturnString = SendToPort(CommandToSend, PortName, 1)
 
         ' A reply containing "OK" plus CrLf is shown in full. Any other reply is treated as a port
         ' message, and only its first 14 characters at most are shown after "Serial Port ".

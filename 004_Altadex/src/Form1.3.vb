@@ -451,7 +451,7 @@ Partial Public Class Form1
                 End If
 
             Case Else
-                MsgBox("Error in Script File", 0, "Script File Processor")
+                MsgBox("Error in Script File", MsgBoxStyle.OkOnly, "Script File Processor")
 
                 ' Exit Function leaves the Boolean default, so this case returns False like the
                 ' other failures.
@@ -466,18 +466,17 @@ Partial Public Class Form1
         Try
             Dwell = CInt(DwellStr)
         Catch ex As Exception
-            MsgBox("Bad Dwell Number, must be between 0000 and 9999 seconds", 0, "Script File Error")
+            MsgBox("Bad Dwell Number, must be between 0000 and 9999 seconds", MsgBoxStyle.OkOnly, "Script File Error")
             Return (False)
         End Try
 
         If Dwell < 0 Or Dwell > 9999 Then
-            MsgBox("Bad Dwell Number, must be between 0000 and 9999 seconds", 0, "Script File Error")
+            MsgBox("Bad Dwell Number, must be between 0000 and 9999 seconds", MsgBoxStyle.OkOnly, "Script File Error")
             Return (False)
         End If
 
 
         'Send Command to 409
-        PortName = ""
         PortName = "COM" + ComGp1.Text
         ' Display the Command
         CommandBox.Text = CommStr0
@@ -539,7 +538,7 @@ Partial Public Class Form1
         Dim DwellDec0 As Integer
         Dim DwellHex0 As String
         Dim DwellHex1 As String
-        Dim ButtonClick As Integer
+        Dim ButtonClick As MsgBoxResult
 
 
         'Determine if data is in table port 0 or port 1
@@ -693,7 +692,7 @@ Partial Public Class Form1
                 CommString = CommStartLine + Address + " " + FreqHex + "," + PhaseHex + "," + AmpHex + "," + DwellHex1 + vbCrLf
 
             Case Else
-                MsgBox("Error in Script File", 0, "Script File Processor")
+                MsgBox("Error in Script File", MsgBoxStyle.OkOnly, "Script File Processor")
                 Return (False)
 
         End Select
@@ -707,9 +706,8 @@ Partial Public Class Form1
 
         If ResponseBox.Text.Contains("Timeout") Or ResponseBox.Text.Contains("Timed Out") Then
             ButtonClick = MsgBox("Error, Command Timed Out", MsgBoxStyle.OkCancel, "File Error")
-            ' 2 is the Cancel result of the OK/Cancel box. The function still returns True either
-            ' way.
-            If ButtonClick = 2 Then
+            ' The function still returns True either way.
+            If ButtonClick = MsgBoxResult.Cancel Then
                 StopRamLoad = 2
 
             End If
@@ -724,7 +722,7 @@ Partial Public Class Form1
         'Load In Variables
         Dim AccumulatorDec As Long = Convert.ToInt64(HexFrequency, 16)
         Dim FreqDec As Double
-        Dim HextFreqDec As String
+        Dim FormattedFreq As String
 
         Select Case ClockSource
 
@@ -746,8 +744,8 @@ Partial Public Class Form1
 
         ' Seven decimals match the 10,000,000 divisor, and the "n" format adds culture group
         ' separators above 999.
-        HextFreqDec = FreqDec.ToString("n7")
-        Return (HextFreqDec)
+        FormattedFreq = FreqDec.ToString("n7")
+        Return (FormattedFreq)
 
     End Function
 
@@ -766,14 +764,14 @@ Partial Public Class Form1
     End Function
 
     Function ComputeAmplitude(ByVal HexAmplitude As String) As String
-        'Convert amplitude from hex to 0 to 100% degrees
+        'Convert amplitude from hex to 0 to 100%
         Dim Amplitude As Integer = Convert.ToInt32(HexAmplitude, 16)
 
         ' 10-bit amplitude to percent: 3FF gives "100.0", and 200 hex (512) gives "50.0".
-        Dim AttenuationPercent As Double = (Amplitude * 100.0) / (1023)
+        Dim AmplitudePercent As Double = (Amplitude * 100.0) / (1023)
 
 
-        Return (AttenuationPercent.ToString("n1"))
+        Return (AmplitudePercent.ToString("n1"))
 
     End Function
 
@@ -855,11 +853,10 @@ Partial Public Class Form1
     End Function
 
     Private Sub EnterExternalClockFrequencyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnterExternalClockFrequencyToolStripMenuItem.Click
-        Dim ButtonClick As Integer
+        Dim ButtonClick As MsgBoxResult
         ButtonClick = MsgBox("Do you have an external clock source connected to the 409A?", MsgBoxStyle.YesNo, "External Clock")
         Select Case ButtonClick
-            ' 6 is the Yes result and 7 the No result of the Yes/No box.
-            Case 6
+            Case MsgBoxResult.Yes
                 Dim ExternalClockFrequencyStr As String = InputBox("Enter the External Clock Frequency in MHz.  Note that the External Clock Frequency times the Clock Multiplier must be less than 500.", "External Clock")
 
                 'Change string to dobule and check valid
@@ -885,29 +882,27 @@ Partial Public Class Form1
                 ' and ComputeFrequency reads the display text.
                 ExternalClockFrequency.Text = ExternalClockFrequencyStr
                 ExternalClockFrequencyVariable = ExternalClockFrequencyStr
-            Case 7
+            Case MsgBoxResult.No
                 MsgBox("Connect an External Clock to the 409A before entering the External Clock Frequence", MsgBoxStyle.OkOnly, "External Clock")
         End Select
     End Sub
 
     Private Sub Set409AToExternalClockOperationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set409AToExternalClockOperationToolStripMenuItem.Click
-        Dim ButtonClick As Integer
+        Dim ButtonClick As MsgBoxResult
         Dim PortName As String
         Dim SendCmd As String
 
         ButtonClick = MsgBox("Do you have an external clock source connected to the 409A?", MsgBoxStyle.YesNo, "External Clock")
         Select Case ButtonClick
             ' Yes falls through to send "C E", while No stops before anything is sent.
-            Case 6
+            Case MsgBoxResult.Yes
 
-            Case 7
+            Case MsgBoxResult.No
                 MsgBox("Connect an External Clock to the 409A before entering the External Clock Frequence", MsgBoxStyle.OkOnly, "External Clock")
                 Exit Sub
         End Select
 
-        SendCmd = "C E"
-        'Append CR and LF to command
-        SendCmd = SendCmd + vbCrLf
+        SendCmd = "C E" + vbCrLf
 
         PortName = "COM" + ComGp1.Text
         'Display the Command
@@ -921,9 +916,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Set409AToInternalClockOperationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Set409AToInternalClockOperationToolStripMenuItem.Click
         Dim PortName As String
-        Dim SendCmd As String = "C I"
-        'Append CR and LF to command
-        SendCmd = SendCmd + vbCrLf
+        Dim SendCmd As String = "C I" + vbCrLf
 
         PortName = "COM" + ComGp1.Text
         'Display the Command
@@ -953,9 +946,9 @@ Partial Public Class Form1
                 Return ("0000" + HexValue)
             Case 5
                 Return ("000" + HexValue)
-            Case 6
+            Case MsgBoxResult.Yes
                 Return ("00" + HexValue)
-            Case 7
+            Case MsgBoxResult.No
                 Return ("0" + HexValue)
             Case 8
                 Return (HexValue)
@@ -1070,7 +1063,7 @@ Partial Public Class Form1
         Dim TableAddress As Integer = 0
         Dim StreamReadLineString As String
 
-        If LoadSettings.ShowDialog <> 1 Then
+        If LoadSettings.ShowDialog <> Windows.Forms.DialogResult.OK Then
             Exit Sub
         End If
         StopRamLoad = 0
