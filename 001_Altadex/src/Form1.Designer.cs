@@ -61,12 +61,12 @@ namespace Altadex
       this.SaveToFileToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.AppendSettingsToFileToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.ExitToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
-      this.AttenuationToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
+      this.FrequencyToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.Set3FrequencyToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.Set2FrequencyToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.SetCosineFrequencyToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.SetSineFrequencyToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
-      this.FrequencyToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
+      this.PhaseToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.SetPhase3ToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.SetPhase2ToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.SetCosinePhaseToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
@@ -80,17 +80,17 @@ namespace Altadex
       this.SetGroup1ToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.SetGroup0ToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.ViewAvailableCOMPortsToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
-      this.UtilityToolStripMenuItem1 = new System.Windows.Forms.ToolStripMenuItem();
+      this.ClearToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.ClearComputerDisplayToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.ClearSettingsToFactoryDefaultsToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.ClearExternalClockFrequencyToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.SaveToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.SaveCurrentSettingsToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.SaveExternalClockFrequencyToConfigFileToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
-      this.CommandToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
+      this.QueryToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.QueryCurrent1940ASettingsToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.QueryBackupSettingsToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
-      this.CommandToolStripMenuItem1 = new System.Windows.Forms.ToolStripMenuItem();
+      this.CommandToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.SendACommandToGroup1ToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.SendACommandToGroup0ToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
       this.DisplayCurrentSettingsToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
@@ -684,7 +684,7 @@ namespace Altadex
       // 
       // MenuStrip1
       // 
-      this.MenuStrip1.Items.AddRange(new System.Windows.Forms.ToolStripItem[] { this.FileToolStripMenuItem, this.AttenuationToolStripMenuItem, this.FrequencyToolStripMenuItem, this.AmplitudeToolStripMenuItem, this.COMPortToolStripMenuItem, this.UtilityToolStripMenuItem1, this.SaveToolStripMenuItem, this.CommandToolStripMenuItem, this.CommandToolStripMenuItem1, this.ClockToolStripMenuItem });
+      this.MenuStrip1.Items.AddRange(new System.Windows.Forms.ToolStripItem[] { this.FileToolStripMenuItem, this.FrequencyToolStripMenuItem, this.PhaseToolStripMenuItem, this.AmplitudeToolStripMenuItem, this.COMPortToolStripMenuItem, this.ClearToolStripMenuItem, this.SaveToolStripMenuItem, this.QueryToolStripMenuItem, this.CommandToolStripMenuItem, this.ClockToolStripMenuItem });
       this.MenuStrip1.Location = new System.Drawing.Point(0, 0);
       this.MenuStrip1.Name = "MenuStrip1";
       this.MenuStrip1.Size = new System.Drawing.Size(952, 24);
@@ -737,12 +737,12 @@ namespace Altadex
       this.ExitToolStripMenuItem.Size = new System.Drawing.Size(219, 22);
       this.ExitToolStripMenuItem.Text = "Exit";
       // 
-      // AttenuationToolStripMenuItem
+      // FrequencyToolStripMenuItem
       // 
-      this.AttenuationToolStripMenuItem.DropDownItems.AddRange(new System.Windows.Forms.ToolStripItem[] { this.Set3FrequencyToolStripMenuItem, this.Set2FrequencyToolStripMenuItem, this.SetCosineFrequencyToolStripMenuItem, this.SetSineFrequencyToolStripMenuItem });
-      this.AttenuationToolStripMenuItem.Name = "AttenuationToolStripMenuItem";
-      this.AttenuationToolStripMenuItem.Size = new System.Drawing.Size(70, 20);
-      this.AttenuationToolStripMenuItem.Text = "Frequency";
+      this.FrequencyToolStripMenuItem.DropDownItems.AddRange(new System.Windows.Forms.ToolStripItem[] { this.Set3FrequencyToolStripMenuItem, this.Set2FrequencyToolStripMenuItem, this.SetCosineFrequencyToolStripMenuItem, this.SetSineFrequencyToolStripMenuItem });
+      this.FrequencyToolStripMenuItem.Name = "FrequencyToolStripMenuItem";
+      this.FrequencyToolStripMenuItem.Size = new System.Drawing.Size(70, 20);
+      this.FrequencyToolStripMenuItem.Text = "Frequency";
       // 
       // Set3FrequencyToolStripMenuItem
       // 
@@ -774,12 +774,12 @@ namespace Altadex
       this.SetSineFrequencyToolStripMenuItem.Size = new System.Drawing.Size(243, 22);
       this.SetSineFrequencyToolStripMenuItem.Text = "Set Frequency of Sine Output ";
       // 
-      // FrequencyToolStripMenuItem
+      // PhaseToolStripMenuItem
       // 
-      this.FrequencyToolStripMenuItem.DropDownItems.AddRange(new System.Windows.Forms.ToolStripItem[] { this.SetPhase3ToolStripMenuItem, this.SetPhase2ToolStripMenuItem, this.SetCosinePhaseToolStripMenuItem, this.SetSinePhaseToolStripMenuItem });
-      this.FrequencyToolStripMenuItem.Name = "FrequencyToolStripMenuItem";
-      this.FrequencyToolStripMenuItem.Size = new System.Drawing.Size(48, 20);
-      this.FrequencyToolStripMenuItem.Text = "Phase";
+      this.PhaseToolStripMenuItem.DropDownItems.AddRange(new System.Windows.Forms.ToolStripItem[] { this.SetPhase3ToolStripMenuItem, this.SetPhase2ToolStripMenuItem, this.SetCosinePhaseToolStripMenuItem, this.SetSinePhaseToolStripMenuItem });
+      this.PhaseToolStripMenuItem.Name = "PhaseToolStripMenuItem";
+      this.PhaseToolStripMenuItem.Size = new System.Drawing.Size(48, 20);
+      this.PhaseToolStripMenuItem.Text = "Phase";
       // 
       // SetPhase3ToolStripMenuItem
       // 
@@ -877,12 +877,12 @@ namespace Altadex
       this.ViewAvailableCOMPortsToolStripMenuItem.Size = new System.Drawing.Size(234, 22);
       this.ViewAvailableCOMPortsToolStripMenuItem.Text = "View Available COM Ports";
       // 
-      // UtilityToolStripMenuItem1
+      // ClearToolStripMenuItem
       // 
-      this.UtilityToolStripMenuItem1.DropDownItems.AddRange(new System.Windows.Forms.ToolStripItem[] { this.ClearComputerDisplayToolStripMenuItem, this.ClearSettingsToFactoryDefaultsToolStripMenuItem, this.ClearExternalClockFrequencyToolStripMenuItem });
-      this.UtilityToolStripMenuItem1.Name = "UtilityToolStripMenuItem1";
-      this.UtilityToolStripMenuItem1.Size = new System.Drawing.Size(44, 20);
-      this.UtilityToolStripMenuItem1.Text = "Clear";
+      this.ClearToolStripMenuItem.DropDownItems.AddRange(new System.Windows.Forms.ToolStripItem[] { this.ClearComputerDisplayToolStripMenuItem, this.ClearSettingsToFactoryDefaultsToolStripMenuItem, this.ClearExternalClockFrequencyToolStripMenuItem });
+      this.ClearToolStripMenuItem.Name = "ClearToolStripMenuItem";
+      this.ClearToolStripMenuItem.Size = new System.Drawing.Size(44, 20);
+      this.ClearToolStripMenuItem.Text = "Clear";
       // 
       // ClearComputerDisplayToolStripMenuItem
       // 
@@ -926,13 +926,13 @@ namespace Altadex
       this.SaveExternalClockFrequencyToConfigFileToolStripMenuItem.Text = "Save External Clock Frequency to Config File";
       this.SaveExternalClockFrequencyToConfigFileToolStripMenuItem.Visible = false;
       // 
-      // CommandToolStripMenuItem
+      // QueryToolStripMenuItem
       // 
-      this.CommandToolStripMenuItem.DropDownItems.AddRange(new System.Windows.Forms.ToolStripItem[] { this.QueryCurrent1940ASettingsToolStripMenuItem, this.QueryBackupSettingsToolStripMenuItem });
-      this.CommandToolStripMenuItem.Name = "CommandToolStripMenuItem";
-      this.CommandToolStripMenuItem.Size = new System.Drawing.Size(49, 20);
-      this.CommandToolStripMenuItem.Text = "Query";
-      this.CommandToolStripMenuItem.Visible = false;
+      this.QueryToolStripMenuItem.DropDownItems.AddRange(new System.Windows.Forms.ToolStripItem[] { this.QueryCurrent1940ASettingsToolStripMenuItem, this.QueryBackupSettingsToolStripMenuItem });
+      this.QueryToolStripMenuItem.Name = "QueryToolStripMenuItem";
+      this.QueryToolStripMenuItem.Size = new System.Drawing.Size(49, 20);
+      this.QueryToolStripMenuItem.Text = "Query";
+      this.QueryToolStripMenuItem.Visible = false;
       // 
       // QueryCurrent1940ASettingsToolStripMenuItem
       // 
@@ -950,12 +950,12 @@ namespace Altadex
       this.QueryBackupSettingsToolStripMenuItem.Text = "Display Backup Settings  (Non-Volatile EEPROM) ";
       this.QueryBackupSettingsToolStripMenuItem.Visible = false;
       // 
-      // CommandToolStripMenuItem1
+      // CommandToolStripMenuItem
       // 
-      this.CommandToolStripMenuItem1.DropDownItems.AddRange(new System.Windows.Forms.ToolStripItem[] { this.SendACommandToGroup1ToolStripMenuItem, this.SendACommandToGroup0ToolStripMenuItem, this.DisplayCurrentSettingsToolStripMenuItem });
-      this.CommandToolStripMenuItem1.Name = "CommandToolStripMenuItem1";
-      this.CommandToolStripMenuItem1.Size = new System.Drawing.Size(66, 20);
-      this.CommandToolStripMenuItem1.Text = "Command";
+      this.CommandToolStripMenuItem.DropDownItems.AddRange(new System.Windows.Forms.ToolStripItem[] { this.SendACommandToGroup1ToolStripMenuItem, this.SendACommandToGroup0ToolStripMenuItem, this.DisplayCurrentSettingsToolStripMenuItem });
+      this.CommandToolStripMenuItem.Name = "CommandToolStripMenuItem";
+      this.CommandToolStripMenuItem.Size = new System.Drawing.Size(66, 20);
+      this.CommandToolStripMenuItem.Text = "Command";
       // 
       // SendACommandToGroup1ToolStripMenuItem
       // 
@@ -974,6 +974,7 @@ namespace Altadex
       // 
       // DisplayCurrentSettingsToolStripMenuItem
       // 
+      this.DisplayCurrentSettingsToolStripMenuItem.Click += new System.EventHandler(this.DisplayCurrentSettingsButton_Click);
       this.DisplayCurrentSettingsToolStripMenuItem.Name = "DisplayCurrentSettingsToolStripMenuItem";
       this.DisplayCurrentSettingsToolStripMenuItem.Size = new System.Drawing.Size(222, 22);
       this.DisplayCurrentSettingsToolStripMenuItem.Text = "Display Current Settings";
@@ -1263,12 +1264,12 @@ namespace Altadex
     internal System.Windows.Forms.ToolStripMenuItem SaveToFileToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem AppendSettingsToFileToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem ExitToolStripMenuItem;
-    internal System.Windows.Forms.ToolStripMenuItem AttenuationToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem FrequencyToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem Set3FrequencyToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem Set2FrequencyToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem SetCosineFrequencyToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem SetSineFrequencyToolStripMenuItem;
-    internal System.Windows.Forms.ToolStripMenuItem FrequencyToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem PhaseToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem SetPhase3ToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem SetPhase2ToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem SetCosinePhaseToolStripMenuItem;
@@ -1282,20 +1283,20 @@ namespace Altadex
     internal System.Windows.Forms.ToolStripMenuItem SetGroup1ToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem SetGroup0ToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem ViewAvailableCOMPortsToolStripMenuItem;
-    internal System.Windows.Forms.ToolStripMenuItem UtilityToolStripMenuItem1;
+    internal System.Windows.Forms.ToolStripMenuItem ClearToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem ClearComputerDisplayToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem ClearSettingsToFactoryDefaultsToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem ClearExternalClockFrequencyToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem SaveToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem SaveCurrentSettingsToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem SaveExternalClockFrequencyToConfigFileToolStripMenuItem;
-    internal System.Windows.Forms.ToolStripMenuItem CommandToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem QueryToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem QueryCurrent1940ASettingsToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem QueryBackupSettingsToolStripMenuItem;
-    internal System.Windows.Forms.ToolStripMenuItem CommandToolStripMenuItem1;
+    internal System.Windows.Forms.ToolStripMenuItem CommandToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem SendACommandToGroup1ToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem SendACommandToGroup0ToolStripMenuItem;
-    private System.Windows.Forms.ToolStripMenuItem _DisplayCurrentSettingsToolStripMenuItem;
+    internal System.Windows.Forms.ToolStripMenuItem DisplayCurrentSettingsToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem ClockToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem EnterExternalClockFrequencyToolStripMenuItem;
     internal System.Windows.Forms.ToolStripMenuItem Set2918ToExternalClockOperationToolStripMenuItem;

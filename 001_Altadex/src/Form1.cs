@@ -2,7 +2,6 @@ using System;
 using System.Diagnostics;
 using System.IO;
 using System.IO.Ports;
-using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
@@ -20,27 +19,6 @@ namespace Altadex
 		public Form1()
 		{
 			InitializeComponent();
-		}
-
-		internal virtual System.Windows.Forms.ToolStripMenuItem DisplayCurrentSettingsToolStripMenuItem {
-            [System.Diagnostics.DebuggerNonUserCode()]
-			get {
-				return _DisplayCurrentSettingsToolStripMenuItem;
-			}
-            [System.Diagnostics.DebuggerNonUserCode()]
-            [MethodImpl(MethodImplOptions.Synchronized)]
-            set {
-				// The handler is detached from the old item before a new one is attached, so a
-				// replaced item stops invoking it and the handler is never attached twice.
-				if (_DisplayCurrentSettingsToolStripMenuItem != null) {
-					_DisplayCurrentSettingsToolStripMenuItem.Click -= DisplayCurrentSettingsButton_Click;
-				}
-
-				_DisplayCurrentSettingsToolStripMenuItem = value;
-				if (_DisplayCurrentSettingsToolStripMenuItem != null) {
-					_DisplayCurrentSettingsToolStripMenuItem.Click += DisplayCurrentSettingsButton_Click;
-				}
-			}
 		}
 
 		private void Form1_Load(object sender, System.EventArgs e)
@@ -68,12 +46,12 @@ namespace Altadex
 
 				switch (ComGp1Variable)
 				{
-					case var @case when @case > 999:
+					case var Port when Port > 999:
 					{
 						Interaction.MsgBox("Port Number too Large", MsgBoxStyle.OkOnly);
 						return;
 						}
-					case var case1 when case1 < 1:
+					case var Port when Port < 1:
 					{
 						Interaction.MsgBox("Port Number too Small", MsgBoxStyle.OkOnly);
 						return;
@@ -81,11 +59,11 @@ namespace Altadex
 				}
 
 			}
-			catch (Exception ex)
+			catch (Exception)
             {
 				// A cancelled input box returns an empty string, so cancelling closes quietly
 				// without an error message.
-				if (Operators.CompareString(NewValueStr, "", false) != 0)
+				if (NewValueStr != "")
                 {
 					Interaction.MsgBox("Bad Entry. Only Integers can be entered. ", MsgBoxStyle.OkOnly);
 				}
@@ -110,12 +88,12 @@ namespace Altadex
 
 				switch (ComGp0Variable)
 				{
-					case var @case when @case > 999:
+					case var Port when Port > 999:
 						{
 							Interaction.MsgBox("Port Number too Large", MsgBoxStyle.OkOnly);
 							return;
 						}
-					case var case1 when case1 < 1:
+					case var Port when Port < 1:
 						{
 							Interaction.MsgBox("Port Number too Small", MsgBoxStyle.OkOnly);
 							return;
@@ -123,10 +101,10 @@ namespace Altadex
 				}
 
 			}
-			catch (Exception ex)
+			catch (Exception)
 			{
 				// Empty input means the dialog was cancelled, so no message is shown.
-				if (Operators.CompareString(NewValueStr, "", false) != 0)
+				if (NewValueStr != "")
 				{
 					Interaction.MsgBox("Bad Entry. Only Integers can be entered. ", MsgBoxStyle.OkOnly);
 				}
@@ -142,11 +120,10 @@ namespace Altadex
 
 		private void LoadFromFileToolStripMenuItem_Click(object sender, System.EventArgs e)
 		{
-			var ret = default(DialogResult);
 			string InputLine;
-			var retBool = false;
+			var LineSucceeded = false;
 
-			ret = LoadSettings.ShowDialog();
+			var ret = LoadSettings.ShowDialog();
 
 			if (ret == DialogResult.OK)
 			{
@@ -173,11 +150,11 @@ namespace Altadex
 							ResponseBox.Text = ResponseBox.Text + InputLine;
 							ResponseBox.Text = ResponseBox.Text + Constants.vbCrLf;
 							// Add CR
-							retBool = ScriptLineProcessor(InputLine);
+							LineSucceeded = ScriptLineProcessor(InputLine);
 							// A failed line ends the script, and the lines after it are never
 							// sent. The completion message below still appears once the loop
 							// exits.
-							if (retBool == false)
+							if (LineSucceeded == false)
 							{
 								Interaction.MsgBox("Bad Command or Communication Error, Exiting Script File", MsgBoxStyle.OkOnly, "409 Script File");
 								break;
@@ -276,7 +253,7 @@ namespace Altadex
 					My.MyProject.Computer.FileSystem.WriteAllText(SaveSettings.FileName, InputString, false);
 				}
 			}
-			catch (Exception ex)
+			catch (Exception)
 			{
 				Interaction.MsgBox("Save to File Error");
 			}
@@ -695,13 +672,13 @@ namespace Altadex
 
 		private void SaveCurrentSettingsToolStripMenuItem_Click(object sender, System.EventArgs e)
 		{
-		 string CommandString, PortTag, RetString;
+			string CommandString, PortName, RetString;
 
 			CommandString = "s" + Constants.vbCrLf;
 
-		 PortTag = "COM" + ComGp1.Text;
+			PortName = "COM" + ComGp1.Text;
 			CommandBox.Text = CommandString;
-			RetString = SendToPort(CommandString, PortTag, 1);
+			RetString = SendToPort(CommandString, PortName, 1);
 
 			// A reply containing "OK" followed by CR LF counts as success. Any other reply is
 			// reduced to its first 14 characters at most and shown after "Serial Port".
@@ -725,7 +702,6 @@ namespace Altadex
 
 		private void CheckBox3_CheckedChanged(object sender, EventArgs e)
 		{
-			const bool On = true; // required because auto translator doesn't translate boolean comparisons
 			switch (CheckBox3.Checked)
             {
 				case false:
@@ -733,7 +709,7 @@ namespace Altadex
 						CheckBox3.Text = "Save Settings Disabled";
 						break;
                     }
-				case On:
+				case true:
                     {
 						CheckBox3.Text = "Save Settings Enabled";
 						break;
@@ -743,7 +719,6 @@ namespace Altadex
 
 		private void CheckBox2_CheckedChanged(object sender, EventArgs e)
 		{
-			const bool On = true; // required because auto translator doesn't translate boolean comparisons
 			switch (CheckBox2.Checked)
 			{
 				case false:
@@ -751,7 +726,7 @@ namespace Altadex
 						CheckBox2.Text = "Save Settings Disabled";
 						break;
 					}
-				case On:
+				case true:
 					{
 						CheckBox2.Text = "Save Settings Enabled";
 						break;
@@ -761,7 +736,6 @@ namespace Altadex
 
 		private void CheckBox1_CheckedChanged(object sender, EventArgs e)
 		{
-			const bool On = true; // required because auto translator doesn't translate boolean comparisons
 			switch (CheckBox1.Checked)
 			{
 				case false:
@@ -769,7 +743,7 @@ namespace Altadex
 						CheckBox1.Text = "Save Settings Disabled";
 						break;
 					}
-				case On:
+				case true:
 					{
 						CheckBox1.Text = "Save Settings Enabled";
 						break;
@@ -779,7 +753,6 @@ namespace Altadex
 
 		private void CheckBox0_CheckedChanged(object sender, EventArgs e)
 		{
-			const bool On = true; // required because auto translator doesn't translate boolean comparisons
 			switch (CheckBox0.Checked)
 			{
 				case false:
@@ -787,7 +760,7 @@ namespace Altadex
 						CheckBox0.Text = "Save Settings Disabled";
 						break;
 					}
-				case On:
+				case true:
 					{
 						CheckBox0.Text = "Save Settings Enabled";
 						break;
@@ -798,11 +771,11 @@ namespace Altadex
 		public void QueryProcessor(string Cmd)
         {
 
-		    string CommandString, PortName, RetString;
+			string CommandString, PortName, RetString;
 
 			CommandString = Cmd + Constants.vbCrLf;
 
-		    PortName = "COM" + ComGp1.Text;
+			PortName = "COM" + ComGp1.Text;
 			CommandBox.Text = CommandString;
 			RetString = SendToPort(CommandString, PortName, 2);
 
@@ -857,12 +830,12 @@ namespace Altadex
 				var NumericValue = Conversions.ToDouble(Freq);
 				switch (NumericValue)
                 {
-					case var @case when @case > 171:
+					case var Value when Value > 171:
 						{
 							Interaction.MsgBox("Frequency too Large", MsgBoxStyle.OkOnly);
 							return false;
 						}
-					case var case1 when case1 < 0:
+					case var Value when Value < 0:
 						{
 							Interaction.MsgBox("Frequency too Small", MsgBoxStyle.OkOnly);
 							return false;
@@ -870,11 +843,11 @@ namespace Altadex
 				}
 
 			}
-			catch (Exception ex)
+			catch (Exception)
             {
 				// Empty input returns false without a message, so cancelling the prompt sends
 				// nothing.
-				if (Operators.CompareString(Freq, "", false) != 0)
+				if (Freq != "")
                 {
 					Interaction.MsgBox("Bad Frequency Entry. Do not enter measurement units like MHz. Only numbers can be entered. ", MsgBoxStyle.OkOnly);
 					return false;
@@ -914,9 +887,9 @@ namespace Altadex
 					return false;
 				}
 			}
-			catch (Exception ex)
+			catch (Exception)
 			{
-				if (Operators.CompareString(Phase, "", false) != 0)
+				if (Phase != "")
 				{
 					Interaction.MsgBox("Bad Phase Entry. Do not enter measurement units like Degrees. Only integer numbers can be entered. ", MsgBoxStyle.OkOnly);
 				}
@@ -942,9 +915,9 @@ namespace Altadex
 					return false;
 				}
 			}
-			catch (Exception ex)
+			catch (Exception)
 			{
-				if (Operators.CompareString(Amplitude, "", false) != 0)
+				if (Amplitude != "")
 				{
 					Interaction.MsgBox("Bad Amplitude Entry. Do not enter measurement unit characters like %. Only integer numbers can be entered. ", MsgBoxStyle.OkOnly);
 				}
